@@ -6,7 +6,7 @@ export MONO_IOMAP=all
 dotnet build FenleTra.sln -nologo -v q -clp:ErrorsOnly
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 rc=0
-xvfb-run -a mono "$runner" tests/Tests/bin/Debug/net48/Tests.dll -parallel none -xml tests/TestResults.xml || rc=$?
+xvfb-run -a mono "$runner" tests/Tests/bin/Debug/net48/Tests.dll -parallel none -noshadow -xml tests/TestResults.xml || rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 a = ET.parse("tests/TestResults.xml").getroot().find("assembly")

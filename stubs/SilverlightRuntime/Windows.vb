@@ -1,0 +1,90 @@
+' Stand-in for the Silverlight plug-in runtime (System.Windows): the application object, message boxes
+' and visibility. The renderer is not rebuilt: a message box is printed and answered with OK.
+Namespace System.Windows
+
+    Public Enum Visibility
+        Visible = 0
+        Collapsed = 1
+    End Enum
+
+    Public Enum MessageBoxButton
+        OK = 0
+        OKCancel = 1
+    End Enum
+
+    Public Enum MessageBoxResult
+        None = 0
+        OK = 1
+        Cancel = 2
+    End Enum
+
+    ''' <summary>Prints the message instead of showing it, and answers OK.</summary>
+    Public NotInheritable Class MessageBox
+        Private Sub New()
+        End Sub
+
+        Public Shared Function Show(ByVal messageBoxText As String) As MessageBoxResult
+            Return Show(messageBoxText, "", MessageBoxButton.OK)
+        End Function
+
+        Public Shared Function Show(ByVal messageBoxText As String, ByVal caption As String, ByVal button As MessageBoxButton) As MessageBoxResult
+            Console.WriteLine("[MessageBox] " & If(String.IsNullOrEmpty(caption), "", caption & ": ") & messageBoxText)
+            Return MessageBoxResult.OK
+        End Function
+    End Class
+
+    ''' <summary>The plug-in's host: the address that the application was loaded from.</summary>
+    Public Class SilverlightHost
+        Public Property Source As Uri
+    End Class
+
+    ''' <summary>The running application; the one made last is Current.</summary>
+    Public Class Application
+        Private Shared _current As Application
+
+        Public Sub New()
+            _current = Me
+        End Sub
+
+        Public Shared ReadOnly Property Current As Application
+            Get
+                Return _current
+            End Get
+        End Property
+
+        Public ReadOnly Property Host As New SilverlightHost
+    End Class
+
+End Namespace
+
+Namespace System.Windows.Controls
+    Public Class Control
+    End Class
+End Namespace
+
+Namespace System.Windows.Threading
+    ''' <summary>Raises Tick every Interval until stopped; ticks never overlap.</summary>
+    Public Class DispatcherTimer
+        Private Shared ReadOnly TickLock As New Object
+        Private _timer As Global.System.Threading.Timer
+
+        Public Property Interval As TimeSpan
+        Public Event Tick As EventHandler
+
+        Public Sub Start()
+            [Stop]()
+            _timer = New Global.System.Threading.Timer(AddressOf OnTick, Nothing, Interval, Interval)
+        End Sub
+
+        Public Sub [Stop]()
+            If _timer IsNot Nothing Then _timer.Dispose()
+            _timer = Nothing
+        End Sub
+
+        Private Sub OnTick(ByVal state As Object)
+            SyncLock TickLock
+                RaiseEvent Tick(Me, EventArgs.Empty)
+            End SyncLock
+        End Sub
+    End Class
+End Namespace
