@@ -6,7 +6,7 @@ Option Explicit On
 ''' as failure rather than as a key.
 ''' </summary>
 <ComClass()> Public Class FenleTra_Common_SkLicense
-  Public ComputerLicense As FenleTra.Common.SkLicense.ComputerLicense = New FenleTra.Common.SkLicense.ComputerLicense
+  Public ComputerLicense As FenleTra.Silverlight.License.ComputerLicense = New FenleTra.Silverlight.License.ComputerLicense
   Public Protection As FenleTra.Common.SkLicense.Protection = New FenleTra.Common.SkLicense.Protection
   Public Function getKoyuKey() As String
     Try
