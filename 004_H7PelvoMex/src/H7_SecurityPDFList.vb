@@ -197,7 +197,7 @@ Public Class H7_SecurityPDFList
 
         If thisApp.IsLocalOfflineUser = False AndAlso System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable = True Then
             Dim gs As New GS_DomainService2
-            Dim qAccLic = gs.GetT_Account_License_koyukeyQuery(thisApp.currentT_User.koyukey)
+            Dim qAccLic = gs.GetT_Account_License_koyukeyQuery(thisApp.currentT_User.UniqueKey)
             gs.Load(qAccLic, _
                     Function(result As LoadOperation(Of T_Account_License)) As Object
 

@@ -38,6 +38,13 @@ Namespace System.Windows
         Public Property Source As Uri
     End Class
 
+    Public Class StartupEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property InitParams As New Dictionary(Of String, String)
+    End Class
+
+    Public Delegate Sub StartupEventHandler(ByVal sender As Object, ByVal e As StartupEventArgs)
+
     ''' <summary>The running application; the one made last is Current.</summary>
     Public Class Application
         Private Shared _current As Application
@@ -53,14 +60,22 @@ Namespace System.Windows
         End Property
 
         Public ReadOnly Property Host As New SilverlightHost
+        Public Property RootVisual As UIElement
+        Public Event Startup As StartupEventHandler
+
+        ''' <summary>The plug-in's part: raises Startup once the application is made.</summary>
+        Public Sub RaiseStartup(ByVal e As StartupEventArgs)
+            RaiseEvent Startup(Me, e)
+        End Sub
+
+        ''' <summary>Loads the XAML that the "/Assembly;component/path" address names into the component.</summary>
+        Public Shared Sub LoadComponent(ByVal component As Object, ByVal resourceLocator As Uri)
+            Markup.XamlReader.LoadComponent(component, resourceLocator)
+        End Sub
     End Class
 
 End Namespace
 
-Namespace System.Windows.Controls
-    Public Class Control
-    End Class
-End Namespace
 
 Namespace System.Windows.Threading
     ''' <summary>Raises Tick every Interval until stopped; ticks never overlap.</summary>
