@@ -1,6 +1,6 @@
 ' Stand-in for the RIA Services toolkit's DomainDataSource control: it loads its DomainContext's query
 ' (QueryName, with QueryParameters whose values may be bindings to other elements) when its
-' LoadCommand runs or Load is called, keeps the rows in Data and raises
+' LoadCommand runs or Load is called (and once loaded, with AutoLoad), keeps the rows in Data and raises
 ' LoadedData, whose handler may mark a load error handled.
 Imports System.Collections.ObjectModel
 Imports System.ServiceModel.DomainServices.Client
@@ -58,7 +58,10 @@ Namespace System.Windows.Controls
 
         Public Sub New()
             _loadCommand = New LoadCommandOf(Me)
+            AddHandler Loaded, Sub() If AutoLoad Then Load()
         End Sub
+
+        Public Property AutoLoad As Boolean
 
         Public Property QueryName As String
         Public Property DomainContext As DomainContext

@@ -41,6 +41,12 @@ Namespace System.Windows
         Public Property Margin As String
         Public Property HorizontalAlignment As HorizontalAlignment = HorizontalAlignment.Stretch
         Public Property DataContext As Object
+        Public Event Loaded As RoutedEventHandler
+
+        ''' <summary>The plug-in's part: raised once the element's XAML has been loaded.</summary>
+        Friend Sub RaiseLoaded()
+            RaiseEvent Loaded(Me, New RoutedEventArgs)
+        End Sub
 
         ''' <summary>The element of that x:Name in the XAML that this element was loaded from.</summary>
         Public Function FindName(ByVal name As String) As Object

@@ -27,18 +27,25 @@ Namespace System.Windows.Markup
             End Using
             Dim scope As New Dictionary(Of String, Object)
             Dim bindings As New List(Of Tuple(Of Object, PropertyInfo, Data.Binding))
-            Fill(component, doc.Root, component, scope, bindings)
+            Dim created As New List(Of FrameworkElement)
+            Fill(component, doc.Root, component, scope, bindings, created)
             ' A binding held by an Object property is read when used; the others are read once, now.
             For Each b In bindings
                 b.Item3.Source = scope(b.Item3.ElementName)
                 If b.Item2 IsNot Nothing Then b.Item2.SetValue(b.Item1, b.Item3.Evaluate(), Nothing)
             Next
+            For Each element As FrameworkElement In created
+                element.RaiseLoaded()
+            Next
         End Sub
 
         Private Shared Sub Fill(ByVal target As Object, ByVal element As XElement, ByVal root As Object,
-                                ByVal scope As Dictionary(Of String, Object), ByVal bindings As List(Of Tuple(Of Object, PropertyInfo, Data.Binding)))
+                                ByVal scope As Dictionary(Of String, Object), ByVal bindings As List(Of Tuple(Of Object, PropertyInfo, Data.Binding)), ByVal created As List(Of FrameworkElement))
             Dim fe As FrameworkElement = TryCast(target, FrameworkElement)
-            If fe IsNot Nothing Then fe.NameScope = scope
+            If fe IsNot Nothing Then
+                fe.NameScope = scope
+                created.Add(fe)
+            End If
             For Each attribute As XAttribute In element.Attributes()
                 If attribute.IsNamespaceDeclaration Then Continue For
                 Dim ns As String = attribute.Name.NamespaceName
@@ -77,14 +84,14 @@ Namespace System.Windows.Markup
                     ' A property element: its children go into the property (a list or a single value).
                     Dim prop As PropertyInfo = target.GetType().GetProperty(local.Substring(local.IndexOf("."c) + 1))
                     For Each item As XElement In child.Elements()
-                        Dim value As Object = Create(item)
-                        Fill(value, item, root, scope, bindings)
+                        Dim value As Object = Create(item, root)
+                        Fill(value, item, root, scope, bindings, created)
                         Dim list As Collections.IList = TryCast(prop.GetValue(target, Nothing), Collections.IList)
                         If list IsNot Nothing AndAlso Not prop.CanWrite Then list.Add(value) Else prop.SetValue(target, value, Nothing)
                     Next
                 Else
-                    Dim value As Object = Create(child)
-                    Fill(value, child, root, scope, bindings)
+                    Dim value As Object = Create(child, root)
+                    Fill(value, child, root, scope, bindings, created)
                     AddContent(target, value)
                 End If
             Next
@@ -108,24 +115,34 @@ Namespace System.Windows.Markup
             End If
         End Sub
 
-        ''' <summary>Makes the element's type: clr-namespace:N(;assembly=A) names N, the default namespace System.Windows.Controls.</summary>
-        Private Shared Function Create(ByVal element As XElement) As Object
+        ''' <summary>
+        ''' Makes the element's type: clr-namespace:N;assembly=A names N in A (else, where A is not to be
+        ''' had, in any loaded assembly), clr-namespace:N alone N in the view's own assembly, and the
+        ''' default namespace System.Windows.Controls or System.Windows.
+        ''' </summary>
+        Private Shared Function Create(ByVal element As XElement, ByVal root As Object) As Object
             Dim ns As String = element.Name.NamespaceName
             Dim names As String()
+            Dim assemblies As IEnumerable(Of Assembly) = AppDomain.CurrentDomain.GetAssemblies()
             If ns.StartsWith("clr-namespace:") Then
-                names = {ns.Substring("clr-namespace:".Length).Split(";"c)(0)}
+                Dim parts As String() = ns.Substring("clr-namespace:".Length).Split(";"c)
+                names = {parts(0)}
+                If parts.Length = 1 Then
+                    assemblies = {root.GetType().Assembly}
+                Else
+                    Try
+                        assemblies = {Assembly.Load(parts(1).Substring("assembly=".Length))}
+                    Catch ex As IO.FileNotFoundException
+                    End Try
+                End If
             ElseIf ns = PresentationNs Then
                 names = {"System.Windows.Controls", "System.Windows"}
             Else
                 Throw New XmlException("Unknown XAML namespace " & ns)
             End If
             For Each n As String In names
-                For Each a As Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                For Each a As Assembly In assemblies
                     Dim t As Type = a.GetType(n & "." & element.Name.LocalName, False)
-                    If t Is Nothing Then
-                        ' A project's own types carry its root namespace in front.
-                        t = a.GetTypes().FirstOrDefault(Function(x) x.FullName.EndsWith("." & n & "." & element.Name.LocalName))
-                    End If
                     If t IsNot Nothing Then Return Activator.CreateInstance(t)
                 Next
             Next
@@ -170,7 +187,7 @@ Namespace System.Windows.Markup
             Dim line As String = Space(indent * 2) & element.GetType().Name
             Dim fe As FrameworkElement = TryCast(element, FrameworkElement)
             If fe IsNot Nothing AndAlso Not String.IsNullOrEmpty(fe.Name) Then line &= " " & fe.Name
-            For Each p As String In {"Text", "Content", "Title"}
+            For Each p As String In {"Text", "Content", "Title", "SelectedValue"}
                 Dim prop As PropertyInfo = element.GetType().GetProperty(p)
                 If prop IsNot Nothing AndAlso prop.PropertyType Is GetType(String) OrElse (prop IsNot Nothing AndAlso TypeOf prop.GetValue(element, Nothing) Is String) Then
                     Dim value As Object = prop.GetValue(element, Nothing)
@@ -187,6 +204,11 @@ Namespace System.Windows.Markup
                 Print(DirectCast(element, Controls.UserControl).Content, output, indent + 1)
             ElseIf TypeOf element Is Controls.ContentControl AndAlso TypeOf DirectCast(element, Controls.ContentControl).Content Is UIElement Then
                 Print(DirectCast(element, Controls.ContentControl).Content, output, indent + 1)
+            ElseIf TypeOf element Is Controls.ComboBox AndAlso DirectCast(element, Controls.ComboBox).ItemsSource IsNot Nothing Then
+                Dim combo As Controls.ComboBox = DirectCast(element, Controls.ComboBox)
+                For Each item As Object In combo.ItemsSource
+                    output.WriteLine(Space(indent * 2 + 2) & "item: " & CStr(Controls.ComboBox.ValueOf(item, combo.DisplayMemberPath)))
+                Next
             ElseIf TypeOf element Is Controls.DataGrid Then
                 PrintRows(DirectCast(element, Controls.DataGrid).ItemsSource, output, indent + 1)
             End If

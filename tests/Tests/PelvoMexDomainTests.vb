@@ -1,0 +1,109 @@
+Imports System.IO
+Imports System.Windows.Controls
+Imports System.ServiceModel.DomainServices.Client
+Imports H7_PelvoMex
+Imports H7_PelvoMex.Web
+
+' 004 domain services: the admin pages loading filtered rows through their views, a failed load, the
+' called operations' rules at the server replacement, and GS_DomainContext's queries.
+Public Class PelvoMexDomainTests
+
+    ''' <summary>A new store holding the given tables (name, rows as XML).</summary>
+    Private Shared Sub NewStore(ByVal ParamArray tables As String())
+        Dim folder As String = TestEnv.NewFolder()
+        Environment.SetEnvironmentVariable("H7_PELVOMEX_WEB_STORE", folder)
+        For i As Integer = 0 To tables.Length - 1 Step 2
+            File.WriteAllText(Path.Combine(folder, tables(i) & ".xml"), "<rows>" & tables(i + 1) & "</rows>")
+        Next
+    End Sub
+
+    Private Const Logs As String =
+        "<row LogID='1' hiduke='2026-12-01T09:00:00' kubun01='login' kubun02='ok' biko='first' hostName='pc1' />" &
+        "<row LogID='2' hiduke='2026-12-02T10:30:00' kubun01='open' kubun02='book1' hostName='pc2' />" &
+        "<row LogID='3' hiduke='2026-12-03T11:00:00' kubun01='login' kubun02='ng' biko='retry' hostName='pc1' />"
+
+    Private Shared Function Rows(Of T)(ByVal grid As DataGrid) As List(Of T)
+        Return grid.ItemsSource.Cast(Of T)().ToList()
+    End Function
+
+    <Fact>
+    Public Sub Log_page_lists_kubun_and_loads_the_filtered_rows()
+        PelvoMexStartTests.StartApp()
+        NewStore("T_Log", Logs)
+        Dim page As New GS_AdminLogView
+        Assert.Equal({"login", "open"}, page.cmbKubun01.ItemsSource.Cast(Of ReturnMessage)().Select(Function(m) m.Name).ToArray())
+        page.cmbKubun01.SelectedValue = "login"
+        page.HidukeETextBox.Text = "2026-12-02"
+        page.T_LogDomainDataSourceLoadButton.PerformClick()
+        Assert.Equal({1}, Rows(Of T_Log)(page.DataGrid1).Select(Function(r) r.LogID).ToArray())
+        page.cmbKubun01.SelectedValue = Nothing
+        page.HidukeETextBox.Text = ""
+        page.BikoTextBox.Text = "re"
+        page.T_LogDomainDataSourceLoadButton.PerformClick()
+        Assert.Equal({3}, Rows(Of T_Log)(page.DataGrid1).Select(Function(r) r.LogID).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Failed_log_load_shows_its_error()
+        PelvoMexStartTests.StartApp()
+        NewStore("T_Log", "<row")
+        Dim page As GS_AdminLogView = Nothing
+        Dim shown As String = TestEnv.Printed(Sub()
+                                                  page = New GS_AdminLogView
+                                                  page.T_LogDomainDataSourceLoadButton.PerformClick()
+                                              End Sub)
+        Assert.Contains("[MessageBox] Load Error: ", shown)
+        Assert.Contains("GetT_Log_whereKubun", shown)
+        Assert.Empty(Rows(Of T_Log)(page.DataGrid1))
+    End Sub
+
+    <Fact>
+    Public Sub Usage_history_is_inserted_closed_and_listed_by_filter()
+        PelvoMexStartTests.StartApp()
+        NewStore()
+        Dim gs As New GS_DomainService2
+        Assert.Equal(1, gs.Load(gs.INSERT_T_RiyorirekiQuery("A1", 1, "S1", 2026, 12, "k1", "web")).Entities.Single().First)
+        Assert.Equal(1, gs.Load(gs.INSERT_T_RiyorirekiQuery("A2", 2, "S2", 2026, 12, "k2", "offline")).Entities.Single().First)
+        Assert.Equal(1, gs.Load(gs.UPDATE_T_RiyorirekiQuery("A1", 1, "S1", 2026, 12, "k1")).Entities.Single().First)
+        Assert.Equal(0, gs.Load(gs.UPDATE_T_RiyorirekiQuery("A1", 1, "S1", 2026, 12, "k1")).Entities.Single().First)
+
+        Dim page As New GS_AdminRiyorireki
+        page.AccountIDTextBox.Text = "A1"
+        page.DateSTextBox.Text = Today.ToString("yyyy-MM-dd")
+        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
+        Dim row As T_Riyorireki = Rows(Of T_Riyorireki)(page.DataGrid1).Single()
+        Assert.Equal("web", row.kubun2)
+        Assert.True(row.riyosyuryo.HasValue)
+        page.AccountIDTextBox.Text = ""
+        page.Web_or_offlineTextBox.Text = "offline"
+        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
+        Assert.False(Rows(Of T_Riyorireki)(page.DataGrid1).Single().riyosyuryo.HasValue)
+        page.DateSTextBox.Text = Today.AddDays(1).ToString("yyyy-MM-dd")
+        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
+        Assert.Empty(Rows(Of T_Riyorireki)(page.DataGrid1))
+    End Sub
+
+    <Fact>
+    Public Sub Licence_operations_refuse_whatever_is_stored()
+        PelvoMexStartTests.StartApp()
+        NewStore("T_Account_License", "<row accountID='A1' kubun='K1' kubun2='web' userID='1' />")
+        Dim gs As New GS_DomainService2
+        Dim called As Boolean
+        Dim op As LoadOperation(Of T_Account_License) = gs.Load(gs.Update_T_Account_LicenseQuery("A1", "1", "K1", "web"), Sub(r) called = True, Nothing)
+        Assert.True(called)
+        Assert.False(op.HasError)
+        Assert.Empty(op.Entities)
+        Assert.Empty(gs.Load(gs.GetT_Account_License_koyukeyQuery("anykey")).Entities)
+    End Sub
+
+    <Fact>
+    Public Sub DomainContext_queries_reach_the_server()
+        PelvoMexStartTests.StartApp()
+        NewStore("Message", "<row Text='hello world' /><row Text='bye' />", "Person", "<row ID='1' Name='Sato' /><row ID='2' Name='Ito' />")
+        Dim context As New GS_DomainContext
+        Assert.Equal({"hello world", "bye"}, context.Load(context.GetMessageQuery()).Entities.Select(Function(m) m.Text).ToArray())
+        Assert.Equal({"bye"}, context.Load(context.Get_EnumerableQuery("by")).Entities.Select(Function(m) m.Text).ToArray())
+        Assert.Equal(2, context.Load(context.GetPersonByNameQuery("Ito")).Entities.Single().ID)
+        Assert.Equal(2, context.Messages.Count)
+    End Sub
+End Class
