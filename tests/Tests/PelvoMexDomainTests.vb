@@ -9,7 +9,7 @@ Imports H7_PelvoMex.Web
 Public Class PelvoMexDomainTests
 
     ''' <summary>A new store holding the given tables (name, rows as XML).</summary>
-    Private Shared Sub NewStore(ByVal ParamArray tables As String())
+    Friend Shared Sub NewStore(ByVal ParamArray tables As String())
         Dim folder As String = TestEnv.NewFolder()
         Environment.SetEnvironmentVariable("H7_PELVOMEX_WEB_STORE", folder)
         For i As Integer = 0 To tables.Length - 1 Step 2

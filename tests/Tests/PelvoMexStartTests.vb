@@ -7,13 +7,13 @@ Imports H7_PelvoMex.Web
 ' validation, converters and small rule classes that the pages rest on.
 Public Class PelvoMexStartTests
 
-    ''' <summary>Starts the application as the plug-in does; its local store is a new folder.</summary>
-    Friend Shared Function StartApp() As App
+    ''' <summary>Starts the application as the plug-in does; its local store is a new folder unless told otherwise.</summary>
+    Friend Shared Function StartApp(Optional ByVal newStore As Boolean = True) As App
         TestEnv.Setup()
         Dim app As New App
         app.Host.Source = New Uri("http://localhost/ClientBin/H7_PelvoMex.xap")
         app.RaiseStartup(New StartupEventArgs)
-        app.appDataPath = TestEnv.NewFolder()
+        If newStore Then app.appDataPath = TestEnv.NewFolder()
         Return app
     End Function
 
