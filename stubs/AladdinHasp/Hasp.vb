@@ -9,28 +9,13 @@ Namespace Aladdin.HASP
     End Enum
 
     Public Class HaspFeature
-        Private ReadOnly _feature As Integer
-
-        Private Sub New(ByVal feature As Integer)
-            _feature = feature
-        End Sub
-
         Public Shared Function FromFeature(ByVal feature As Integer) As HaspFeature
-            Return New HaspFeature(feature)
+            Return New HaspFeature
         End Function
-
-        Public ReadOnly Property Feature As Integer
-            Get
-                Return _feature
-            End Get
-        End Property
     End Class
 
     Public Class Hasp
-        Private ReadOnly _feature As HaspFeature
-
         Public Sub New(ByVal feature As HaspFeature)
-            _feature = feature
         End Sub
 
         ' No key is attached, so no session is opened whatever the vendor code.

@@ -16,8 +16,6 @@ Namespace System.ServiceModel.DomainServices.Client
     Public Class EntityQuery
         Public Property QueryName As String
         Public Property Parameters As IDictionary(Of String, Object)
-        Public Property HasSideEffects As Boolean
-        Public Property IsComposable As Boolean
         Public Property EntityType As Type
     End Class
 
@@ -67,11 +65,6 @@ Namespace System.ServiceModel.DomainServices.Client
         Inherits OperationBase
         Public Property EntityQuery As EntityQuery
         Public Property AllEntities As IEnumerable(Of Entity) = New List(Of Entity)
-        Public ReadOnly Property TotalEntityCount As Integer
-            Get
-                Return AllEntities.Count()
-            End Get
-        End Property
     End Class
 
     Public NotInheritable Class LoadOperation(Of TEntity As Entity)
@@ -134,8 +127,7 @@ Namespace System.ServiceModel.DomainServices.Client
         End Sub
 
         Public Function CreateQuery(Of TEntity As Entity)(ByVal queryName As String, ByVal parameters As IDictionary(Of String, Object), ByVal hasSideEffects As Boolean, ByVal isComposable As Boolean) As EntityQuery(Of TEntity)
-            Return New EntityQuery(Of TEntity) With {.QueryName = queryName, .Parameters = parameters, .HasSideEffects = hasSideEffects,
-                                                      .IsComposable = isComposable, .EntityType = GetType(TEntity)}
+            Return New EntityQuery(Of TEntity) With {.QueryName = queryName, .Parameters = parameters, .EntityType = GetType(TEntity)}
         End Function
 
         Public Function Load(Of TEntity As Entity)(ByVal query As EntityQuery(Of TEntity)) As LoadOperation(Of TEntity)

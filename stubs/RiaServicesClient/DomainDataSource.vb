@@ -21,12 +21,6 @@ Namespace System.Windows.Controls
             _op = op
         End Sub
 
-        Public ReadOnly Property Entities As IEnumerable(Of Entity)
-            Get
-                Return _op.AllEntities
-            End Get
-        End Property
-
         Public ReadOnly Property HasError As Boolean
             Get
                 Return _op.HasError
@@ -36,12 +30,6 @@ Namespace System.Windows.Controls
         Public ReadOnly Property [Error] As Exception
             Get
                 Return _op.Error
-            End Get
-        End Property
-
-        Public ReadOnly Property IsErrorHandled As Boolean
-            Get
-                Return _op.IsErrorHandled
             End Get
         End Property
 

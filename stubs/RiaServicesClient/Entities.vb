@@ -24,7 +24,6 @@ Namespace System.ServiceModel.DomainServices.Client
         Implements INotifyPropertyChanged
 
         Private _deserializing As Boolean
-        Private _hasChanges As Boolean
 
         Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 
@@ -33,18 +32,12 @@ Namespace System.ServiceModel.DomainServices.Client
             Return Nothing
         End Function
 
-        Public ReadOnly Property HasChanges As Boolean
-            Get
-                Return _hasChanges
-            End Get
-        End Property
-
         Protected Sub RaisePropertyChanged(ByVal propertyName As String)
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
         End Sub
 
+        ''' <summary>Nothing is tracked before a change, since no changes are submitted.</summary>
         Protected Sub RaiseDataMemberChanging(ByVal propertyName As String)
-            If Not _deserializing Then _hasChanges = True
         End Sub
 
         Protected Sub RaiseDataMemberChanged(ByVal propertyName As String)
@@ -111,11 +104,6 @@ Namespace System.ServiceModel.DomainServices.Client
         Implements Collections.IEnumerable
 
         Protected ReadOnly Items As New List(Of Entity)
-        Public ReadOnly Property SupportedOperations As EntitySetOperations
-
-        Protected Sub New(ByVal operations As EntitySetOperations)
-            SupportedOperations = operations
-        End Sub
 
         Public ReadOnly Property Count As Integer
             Get
@@ -143,20 +131,6 @@ Namespace System.ServiceModel.DomainServices.Client
         Inherits EntitySet
         Implements IEnumerable(Of TEntity)
 
-        Friend Sub New(ByVal operations As EntitySetOperations)
-            MyBase.New(operations)
-        End Sub
-
-        Public Sub Add(ByVal entity As TEntity)
-            If (SupportedOperations And EntitySetOperations.Add) = 0 Then Throw New NotSupportedException(GetType(TEntity).Name & " entities cannot be added.")
-            Items.Add(entity)
-        End Sub
-
-        Public Sub Remove(ByVal entity As TEntity)
-            If (SupportedOperations And EntitySetOperations.Remove) = 0 Then Throw New NotSupportedException(GetType(TEntity).Name & " entities cannot be removed.")
-            Items.Remove(entity)
-        End Sub
-
         Public Function GetEnumerator() As IEnumerator(Of TEntity) Implements IEnumerable(Of TEntity).GetEnumerator
             Return Items.Cast(Of TEntity)().GetEnumerator()
         End Function
@@ -167,7 +141,7 @@ Namespace System.ServiceModel.DomainServices.Client
         Private ReadOnly _sets As New Dictionary(Of Type, EntitySet)
 
         Protected Sub CreateEntitySet(Of TEntity As Entity)(ByVal supportedOperations As EntitySetOperations)
-            _sets.Add(GetType(TEntity), New EntitySet(Of TEntity)(supportedOperations))
+            _sets.Add(GetType(TEntity), New EntitySet(Of TEntity))
         End Sub
 
         Public Function GetEntitySet(Of TEntity As Entity)() As EntitySet(Of TEntity)
@@ -182,24 +156,15 @@ Namespace System.ServiceModel.DomainServices.Client
     End Class
 
     ''' <summary>What a query operation of the service contract answers.</summary>
-    <DataContract>
     Public NotInheritable Class QueryResult(Of T)
-        <DataMember> Public Property RootResults As IEnumerable(Of T)
-        <DataMember> Public Property TotalCount As Integer
     End Class
 
     ''' <summary>The fault that the service contract declares.</summary>
-    <DataContract([Namespace]:="DomainServices")>
     Public NotInheritable Class DomainServiceFault
-        <DataMember> Public Property ErrorCode As Integer
-        <DataMember> Public Property ErrorMessage As String
     End Class
 
     ''' <summary>One change of a submission, as the service contract declares it.</summary>
-    <DataContract>
     Public NotInheritable Class ChangeSetEntry
-        <DataMember> Public Property Id As Integer
-        <DataMember> Public Property Entity As Object
     End Class
 
     Public Class DomainOperationException

@@ -16,12 +16,6 @@ Namespace System.ServiceModel.DomainServices.Client
             _serviceUri = serviceUri
         End Sub
 
-        Public ReadOnly Property ServiceUri As Uri
-            Get
-                Return _serviceUri
-            End Get
-        End Property
-
         Private Function ServiceType() As Type
             Dim file As String = _serviceUri.OriginalString.Split("/"c).Last()
             Dim typeName As String = file.Substring(0, file.Length - ".svc".Length).Replace("-"c, "."c)

@@ -75,10 +75,6 @@ Namespace System.IO.IsolatedStorage
             Return _values.Remove(key)
         End Function
 
-        Public Function Contains(ByVal key As String) As Boolean
-            Return _values.ContainsKey(key)
-        End Function
-
         Public Sub Save()
             Directory.CreateDirectory(Path.GetDirectoryName(_file))
             Dim root As New Xml.Linq.XElement("settings")

@@ -36,11 +36,7 @@ Namespace System.Windows
         Friend NameScope As Dictionary(Of String, Object)
 
         Public Property Name As String
-        Public Property Width As Double = Double.NaN
-        Public Property Height As Double = Double.NaN
-        Public Property Margin As String
         Public Property HorizontalAlignment As HorizontalAlignment = HorizontalAlignment.Stretch
-        Public Property DataContext As Object
         Public Event Loaded As RoutedEventHandler
 
         ''' <summary>The plug-in's part: raised once the element's XAML has been loaded.</summary>
@@ -104,7 +100,6 @@ End Namespace
 Namespace System.Windows.Controls
     Public Class Control
         Inherits FrameworkElement
-        Public Property IsEnabled As Boolean = True
     End Class
 
     Public Class ContentControl
@@ -144,7 +139,6 @@ Namespace System.Windows.Controls
 
     Public Class StackPanel
         Inherits Panel
-        Public Property Orientation As String
     End Class
 
     Public Class RowDefinition
@@ -169,7 +163,6 @@ Namespace System.Windows.Controls
 
     Public Class HyperlinkButton
         Inherits Button
-        Public Property NavigateUri As Uri
     End Class
 
     Public Class Label
@@ -188,7 +181,6 @@ Namespace System.Windows.Controls
 
     Public Class Image
         Inherits FrameworkElement
-        Public Property Source As String
         Public Property Stretch As Media.Stretch = Media.Stretch.Uniform
     End Class
 
@@ -238,6 +230,5 @@ Namespace System.Windows.Controls
     Public Class DataGrid
         Inherits Control
         Public Property ItemsSource As Collections.IEnumerable
-        Public Property AutoGenerateColumns As Boolean = True
     End Class
 End Namespace

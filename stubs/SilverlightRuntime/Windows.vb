@@ -9,13 +9,10 @@ Namespace System.Windows
 
     Public Enum MessageBoxButton
         OK = 0
-        OKCancel = 1
     End Enum
 
     Public Enum MessageBoxResult
-        None = 0
         OK = 1
-        Cancel = 2
     End Enum
 
     ''' <summary>Prints the message instead of showing it, and answers OK.</summary>

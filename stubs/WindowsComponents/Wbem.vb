@@ -31,10 +31,11 @@ Public Class SWbemServices
                 Dim value As String = m.Groups(3).Value.Trim()
                 For Each p As Process In Process.GetProcesses()
                     Dim item As New Win32_Process(p)
+                    If item.HasEnded Then Continue For
                     If field = "" _
                        OrElse (field = "processid" AndAlso CStr(item.ProcessId) = value) _
                        OrElse (field = "name" AndAlso String.Equals("'" & item.Name.Replace("\", "\\").Replace("'", "\'") & "'", value, StringComparison.OrdinalIgnoreCase)) Then
-                        If Not item.HasEnded Then result.Add(item)
+                        result.Add(item)
                     End If
                 Next
             Case Else
@@ -98,11 +99,16 @@ Public Class Win32_Process
                 If program IsNot Nothing Then Return Path.GetFileName(program)
             End If
             If args.Length > 0 AndAlso args(0) <> "" Then Return Path.GetFileName(args(0))
-            Return _process.ProcessName
+            Try
+                Return _process.ProcessName
+            Catch ex As InvalidOperationException
+                ' A process that ended while it was being read has no name left.
+                Return ""
+            End Try
         End Get
     End Property
 
-    ''' <summary>True for a process that has ended and is only waiting to be reaped.</summary>
+    ''' <summary>True for a process that has ended, or only waits to be reaped.</summary>
     Friend ReadOnly Property HasEnded As Boolean
         Get
             Try
@@ -114,8 +120,13 @@ Public Class Win32_Process
         End Get
     End Property
 
+    ''' <summary>0 when ended; a process already gone answers an error code, as WMI does, not an exception.</summary>
     Public Function Terminate() As Integer
-        _process.Kill()
-        Return 0
+        Try
+            _process.Kill()
+            Return 0
+        Catch ex As InvalidOperationException
+            Return 2
+        End Try
     End Function
 End Class

@@ -65,23 +65,6 @@ Namespace Net
             startWaiting()
         End Sub
 
-        ''' <summary>
-        ''' 実行中のダウンロードを全て中止し、待ちを空にする
-        ''' </summary>
-        Public Sub cancelDownload()
-            Dim clients As List(Of WebClient)
-            SyncLock _waiting
-                _waiting.Clear()
-                clients = _running.Values.ToList()
-                _running.Clear()
-            End SyncLock
-            For Each wc As WebClient In clients
-                RemoveHandler wc.DownloadProgressChanged, AddressOf wc_DownloadProgressChanged
-                cancelDownloadHandler(wc)
-                wc.CancelAsync()
-            Next
-        End Sub
-
         Protected Sub wc_DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
             Dim DownLoadList As DownLoadData = TryCast(e.UserState, DownLoadData)
             If DownLoadList IsNot Nothing Then DownLoadList.progressPercentage = e.ProgressPercentage
