@@ -39,10 +39,10 @@ Public Class H7_LocalData
     End Sub
 
     ''' <summary>
-    ''' サーバー(クラウド)の使用権で、ローカルの一覧のそのアカウントの分を置き換えた一覧を返す
+    ''' サーバー(クラウド)の使用権で、ローカルの一覧のそのアカウントの、クラウドの使用権にある区分の分だけを置き換えた一覧を返す
     ''' </summary>
     Public Function update_T_Account_License_Cloud(ByVal accountID As String, ByVal ls As List(Of T_Account_License), ByVal cloud As IEnumerable(Of T_Account_License)) As List(Of T_Account_License)
-        Dim result As List(Of T_Account_License) = ls.Where(Function(itm) itm.accountID <> accountID).ToList()
+        Dim result As List(Of T_Account_License) = ls.Where(Function(itm) itm.accountID <> accountID OrElse Not cloud.Any(Function(c) c.kubun = itm.kubun)).ToList()
         result.AddRange(cloud)
         Return result
     End Function

@@ -8,6 +8,7 @@ Namespace System.Windows.Markup
     Public NotInheritable Class XamlReader
         Private Const XamlNs As String = "http://schemas.microsoft.com/winfx/2006/xaml"
         Private Const PresentationNs As String = "http://schemas.microsoft.com/winfx/2006/xaml/presentation"
+        Private Const SdkNs As String = PresentationNs & "/sdk"
 
         Private Sub New()
         End Sub
@@ -118,7 +119,7 @@ Namespace System.Windows.Markup
         ''' <summary>
         ''' Makes the element's type: clr-namespace:N;assembly=A names N in A (else, where A is not to be
         ''' had, in any loaded assembly), clr-namespace:N alone N in the view's own assembly, and the
-        ''' default namespace System.Windows.Controls or System.Windows.
+        ''' default namespace System.Windows.Controls or System.Windows, the SDK's namespace System.Windows.Controls.
         ''' </summary>
         Private Shared Function Create(ByVal element As XElement, ByVal root As Object) As Object
             Dim ns As String = element.Name.NamespaceName
@@ -137,6 +138,8 @@ Namespace System.Windows.Markup
                 End If
             ElseIf ns = PresentationNs Then
                 names = {"System.Windows.Controls", "System.Windows"}
+            ElseIf ns = SdkNs Then
+                names = {"System.Windows.Controls"}
             Else
                 Throw New XmlException("Unknown XAML namespace " & ns)
             End If

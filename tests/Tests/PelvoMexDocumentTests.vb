@@ -4,22 +4,19 @@ Imports H7_PelvoMex
 Imports H7_PelvoMex.Web
 
 ' 004 documents and licences: H7_SecurityPDFList through SecurityPDFList and the reader stand-in, with
-' the licence server that grants nothing; USBcheck with the release tool stand-in; H7_LocalFile.
+' the licence server that grants nothing (tests of a granted licence begin behind the check, in App's
+' list); USBcheck with the release tool stand-in; H7_LocalFile.
 Public Class PelvoMexDocumentTests
     Private Const ToolKey As String = "HKEY_LOCAL_MACHINE\SOFTWARE\LANMEREX\CALPAC\FL"
-
-    Private Shared Function NewPdf() As String
-        Dim file As String = Path.Combine(TestEnv.NewFolder(), "book.pdf")
-        System.IO.File.WriteAllText(file, "%PDF-1.4 book")
-        Return file
-    End Function
 
     Private Shared Function Book() As ShosekiList
         Return New ShosekiList With {.shosekiID = "S1", .year = 2026, .month = 12, .kubun03 = "A"}
     End Function
 
-    Private Shared Function Placeholders(ByVal app As App) As Integer
-        Return app.currentT_Account_License.Concat(New H7_LocalData().get_T_Account_License("")).Count(Function(l) l.accountID = "-999999")
+    ''' <summary>The placeholders' kubuns in memory, then in the local store: "K1,K2|K1,K2".</summary>
+    Private Shared Function Placeholders(ByVal app As App) As String
+        Dim kubuns As Func(Of IEnumerable(Of T_Account_License), String) = Function(ls) String.Join(",", ls.Where(Function(l) l.accountID = "-999999").Select(Function(l) l.kubun))
+        Return kubuns(app.currentT_Account_License) & "|" & kubuns(New H7_LocalData().get_T_Account_License(""))
     End Function
 
     Private Shared Function UsageRows() As List(Of T_Riyorireki)
@@ -27,28 +24,41 @@ Public Class PelvoMexDocumentTests
         Return gs.Load(gs.Get_T_RiyorirekiQuery("", "", "", "", "", "", "", "")).Entities.ToList()
     End Function
 
+    ''' <summary>"web" rows as a granted login would have loaded them: in App's list, saved as the App saves it.</summary>
+    Private Shared Sub Granted(ByVal app As App, ByVal ParamArray kubuns As String())
+        For Each kubun As String In kubuns
+            app.currentT_Account_License.Add(New T_Account_License With {.accountID = "A1", .kubun = kubun, .kubun2 = "web", .userID = 7})
+        Next
+        Call New H7_LocalData().update_T_Account_License(app.currentT_Account_License)
+    End Sub
+
+    Private Shared Function ReaderRuns() As Boolean
+        Return TestEnv.WaitFor(Function() New FenleTra.Silverlight.Diagnostics.Process().During_execution("AcroRd32.exe"), 10)
+    End Function
+
     <Fact>
-    Public Sub Trial_document_gets_a_placeholder_licence_until_its_reader_ends()
+    Public Sub Trial_documents_keep_their_placeholder_licences_until_each_reader_ends()
         Dim app As App = PelvoMexStartTests.StartApp()
         PelvoMexDomainTests.NewStore()
         Dim list As New H7_SecurityPDFList
-        Dim closed As Boolean
-        AddHandler list._closedPDFCompletedList, Sub(s, p) closed = True
-        Dim pdf As String = NewPdf()
+        Dim closed As Integer
+        AddHandler list._closedPDFCompletedList, Sub(s, p) closed += 1
+        Dim pdf As String = TestEnv.NewPdf()
         Assert.True(list.openPDF(pdf, "K1", "tmp.skptaiken.ka", Book()))
         Dim placeholder As T_Account_License = app.currentT_Account_License.Single()
         Assert.Equal({"-999999", "K1", "skptaiken"}, {placeholder.accountID, placeholder.kubun, placeholder.kubun2})
-        Assert.Equal(2, Placeholders(app))
-        Assert.Equal(1, list.Count_KubunNo("K1"))
-        Assert.Equal(1, list.Count_Instance())
         Assert.True(list.OpenPDFListState(pdf))
         Assert.False(list.openPDF(pdf, "K1", "tmp.skptaiken.ka", Book()))
-        Assert.True(TestEnv.WaitFor(Function() New FenleTra.Silverlight.Diagnostics.Process().During_execution("AcroRd32.exe"), 10))
-        For Each p As Object In New WindowsComponents.SWbemLocator().ConnectServer().ExecQuery("Select * From Win32_Process WHERE name='AcroRd32.exe'")
-            p.Terminate()
-        Next
-        Assert.True(TestEnv.WaitFor(Function() closed, 15))
-        Assert.Equal(0, Placeholders(app))
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K2", "tmp.skptaiken.ka", Book()))
+        Assert.Equal("K1,K2|K1,K2", Placeholders(app))
+        Assert.Equal(1, list.Count_KubunNo("K1"))
+        Assert.Equal(2, list.Count_Instance())
+        Assert.True(ReaderRuns())
+        Assert.True(list.closeAllPDF("K1", ""))
+        Assert.Equal("K2|K2", Placeholders(app))
+        TestEnv.EndReaders()
+        Assert.True(TestEnv.WaitFor(Function() closed = 2, 15))
+        Assert.Equal("|", Placeholders(app))
         Assert.Equal(0, list.Count_Instance())
         Assert.Empty(UsageRows())
     End Sub
@@ -58,19 +68,65 @@ Public Class PelvoMexDocumentTests
         Dim app As App = PelvoMexStartTests.StartApp()
         PelvoMexDomainTests.NewStore()
         Dim list As New H7_SecurityPDFList
-        Assert.True(list.openPDF(NewPdf(), "K1", "tmp.skptaiken.ka", Book()))
-        Assert.True(list.openPDF(NewPdf(), "K1", "seihin", Book()))
-        ' The refused update brings back no licence rows for the account, so its rows go locally too.
-        Assert.Equal(0, Placeholders(app))
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K1", "tmp.skptaiken.ka", Book()))
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K1", "seihin", Book()))
+        ' The refused update brings back no licence rows, which changes nothing.
+        Assert.Equal("K1|K1", Placeholders(app))
         Dim row As T_Riyorireki = UsageRows().Single()
         Assert.Equal({"-999999", "S1", "web"}, {row.accountID, row.ShosekiID, row.kubun2})
-        Assert.False(row.riyosyuryo.HasValue)
         Assert.Equal(2, list.Count_KubunNo("K1"))
         Assert.True(list.closeAllPDF("K1", ""))
         Assert.Equal(0, list.Count_Instance())
         Assert.False(list.closeAllPDF("", ""))
+        ' The trial document closed first, while the other of its kubun was open, so its placeholder stays.
+        Assert.Equal("K1|K1", Placeholders(app))
+        Assert.False(UsageRows().Single().riyosyuryo.HasValue)
+    End Sub
+
+    <Fact>
+    Public Sub Web_licence_is_released_when_its_reader_ends_and_the_use_gets_its_end()
+        Dim app As App = PelvoMexStartTests.StartApp()
+        PelvoMexDomainTests.NewStore()
+        Granted(app, "K1")
+        Dim list As New H7_SecurityPDFList
+        Dim closed As Boolean
+        AddHandler list._closedPDFCompletedList, Sub(s, p) closed = True
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K1", "seihin", Book()))
+        Assert.Equal({"A1", "web"}, UsageRows().Select(Function(r) {r.accountID, r.kubun2}).Single())
+        Assert.True(ReaderRuns())
+        TestEnv.EndReaders()
+        Assert.True(TestEnv.WaitFor(Function() closed, 15))
+        ' The server refuses the release; its empty reply leaves the list as it was.
+        Assert.Equal("web", app.currentT_Account_License.Single().kubun2)
+
+        Dim page As New GS_AdminRiyorireki
+        page.AccountIDTextBox.Text = "A1"
+        page.DateSTextBox.Text = Today.ToString("yyyy-MM-dd")
+        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
+        Dim used As T_Riyorireki = PelvoMexDomainTests.Rows(Of T_Riyorireki)(page.DataGrid1).Single()
+        Assert.Equal("S1", used.ShosekiID)
+        Assert.True(used.riyosyuryo.HasValue)
+        page.Web_or_offlineTextBox.Text = "offline"
+        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
+        Assert.Empty(PelvoMexDomainTests.Rows(Of T_Riyorireki)(page.DataGrid1))
+    End Sub
+
+    <Fact>
+    Public Sub Clearing_web_licences_keeps_those_whose_program_runs()
+        Dim app As App = PelvoMexStartTests.StartApp()
+        PelvoMexDomainTests.NewStore()
+        Granted(app, "K1", "K2")
+        Dim books As New List(Of T_Shoseki) From {New T_Shoseki With {.shosekiID = "K1", .filename = "absent.exe"}, New T_Shoseki With {.shosekiID = "K2", .filename = "AcroRd32.exe"}}
+        Using fs As New FileStream(Path.Combine(app.appDataPath, "T_Shoseki.xml"), FileMode.Create)
+            Call New Runtime.Serialization.DataContractSerializer(books.GetType()).WriteObject(fs, books)
+        End Using
+        Dim list As New H7_SecurityPDFList
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K3", "", Book()))
+        Assert.True(ReaderRuns())
         Assert.True(list.clearWebLicense())
-        Assert.Empty(app.currentT_Account_License)
+        Assert.Equal({"", "web"}, app.currentT_Account_License.Select(Function(l) l.kubun2).ToArray())
+        Assert.Equal({"", "web"}, New H7_LocalData().get_T_Account_License("A1").Select(Function(l) l.kubun2).ToArray())
+        Assert.True(list.closeAllPDF("", ""))
     End Sub
 
     <Fact>
@@ -79,13 +135,11 @@ Public Class PelvoMexDocumentTests
         PelvoMexDomainTests.NewStore()
         app.IsLocalOfflineUser = True
         Dim list As New H7_SecurityPDFList
-        Assert.True(list.openPDF(NewPdf(), "K1", "tmp.skptaiken.ka", Book()))
-        Assert.True(list.openPDF(NewPdf(), "K1", "seihin", Book()))
-        Assert.Equal(2, Placeholders(app))
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K1", "tmp.skptaiken.ka", Book()))
+        Assert.True(list.openPDF(TestEnv.NewPdf(), "K1", "seihin", Book()))
+        Assert.Equal("K1|K1", Placeholders(app))
         Assert.True(list.clearWebLicense())
-        ' The trial document closes first while the other of its kubun is open, so its placeholder stays.
         Assert.True(list.closeAllPDF("", ""))
-        Assert.Equal(2, Placeholders(app))
         Assert.Empty(UsageRows())
     End Sub
 
@@ -115,7 +169,7 @@ Public Class PelvoMexDocumentTests
     Public Sub LocalFile_calls_and_the_debug_log()
         Dim app As App = PelvoMexStartTests.StartApp()
         Dim files As New H7_LocalFile
-        Dim source As String = NewPdf()
+        Dim source As String = TestEnv.NewPdf()
         Dim target As String = Path.Combine(app.appDataPath, "copy.pdf")
         Assert.True(files.CopyLocalPDFFile(source, target, False))
         Assert.False(files.CopyLocalPDFFile(source, target, False))

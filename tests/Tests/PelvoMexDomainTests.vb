@@ -22,7 +22,7 @@ Public Class PelvoMexDomainTests
         "<row LogID='2' hiduke='2026-12-02T10:30:00' kubun01='open' kubun02='book1' hostName='pc2' />" &
         "<row LogID='3' hiduke='2026-12-03T11:00:00' kubun01='login' kubun02='ng' biko='retry' hostName='pc1' />"
 
-    Private Shared Function Rows(Of T)(ByVal grid As DataGrid) As List(Of T)
+    Friend Shared Function Rows(Of T)(ByVal grid As DataGrid) As List(Of T)
         Return grid.ItemsSource.Cast(Of T)().ToList()
     End Function
 
@@ -55,32 +55,6 @@ Public Class PelvoMexDomainTests
         Assert.Contains("[MessageBox] Load Error: ", shown)
         Assert.Contains("GetT_Log_whereKubun", shown)
         Assert.Empty(Rows(Of T_Log)(page.DataGrid1))
-    End Sub
-
-    <Fact>
-    Public Sub Usage_history_is_inserted_closed_and_listed_by_filter()
-        PelvoMexStartTests.StartApp()
-        NewStore()
-        Dim gs As New GS_DomainService2
-        Assert.Equal(1, gs.Load(gs.INSERT_T_RiyorirekiQuery("A1", 1, "S1", 2026, 12, "k1", "web")).Entities.Single().First)
-        Assert.Equal(1, gs.Load(gs.INSERT_T_RiyorirekiQuery("A2", 2, "S2", 2026, 12, "k2", "offline")).Entities.Single().First)
-        Assert.Equal(1, gs.Load(gs.UPDATE_T_RiyorirekiQuery("A1", 1, "S1", 2026, 12, "k1")).Entities.Single().First)
-        Assert.Equal(0, gs.Load(gs.UPDATE_T_RiyorirekiQuery("A1", 1, "S1", 2026, 12, "k1")).Entities.Single().First)
-
-        Dim page As New GS_AdminRiyorireki
-        page.AccountIDTextBox.Text = "A1"
-        page.DateSTextBox.Text = Today.ToString("yyyy-MM-dd")
-        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
-        Dim row As T_Riyorireki = Rows(Of T_Riyorireki)(page.DataGrid1).Single()
-        Assert.Equal("web", row.kubun2)
-        Assert.True(row.riyosyuryo.HasValue)
-        page.AccountIDTextBox.Text = ""
-        page.Web_or_offlineTextBox.Text = "offline"
-        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
-        Assert.False(Rows(Of T_Riyorireki)(page.DataGrid1).Single().riyosyuryo.HasValue)
-        page.DateSTextBox.Text = Today.AddDays(1).ToString("yyyy-MM-dd")
-        page.T_RiyorirekiDomainDataSourceLoadButton.PerformClick()
-        Assert.Empty(Rows(Of T_Riyorireki)(page.DataGrid1))
     End Sub
 
     <Fact>

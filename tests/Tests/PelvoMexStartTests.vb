@@ -38,18 +38,19 @@ Public Class PelvoMexStartTests
     End Function
 
     <Fact>
-    Public Sub LocalData_merges_server_rows_per_account_deletes_and_keeps_them()
+    Public Sub LocalData_merges_server_rows_per_account_and_kubun_deletes_and_keeps_them()
         StartApp()
         Dim local As New H7_LocalData
         Assert.Empty(local.get_T_Account_License(""))
         Dim ls As New List(Of T_Account_License) From {License("A", "K1", "web"), License("A", "K2", ""), License("B", "K1", "")}
-        Dim merged As List(Of T_Account_License) = local.update_T_Account_License_Cloud("A", ls, {License("A", "K3", "offline")})
-        Assert.Equal({"B/K1", "A/K3"}, merged.Select(Function(l) l.accountID & "/" & l.kubun).ToArray())
+        Dim merged As List(Of T_Account_License) = local.update_T_Account_License_Cloud("A", ls, {License("A", "K1", "offline")})
+        Assert.Equal({"A/K2/", "B/K1/", "A/K1/offline"}, merged.Select(Function(l) l.accountID & "/" & l.kubun & "/" & l.kubun2).ToArray())
+        Assert.Equal(ls, local.update_T_Account_License_Cloud("A", ls, {}))
         Dim deleted As List(Of T_Account_License) = local.delete_T_Account_License("B", "K1", merged)
-        Assert.Equal({"A/K3"}, deleted.Select(Function(l) l.accountID & "/" & l.kubun).ToArray())
+        Assert.Equal({"A/K2", "A/K1"}, deleted.Select(Function(l) l.accountID & "/" & l.kubun).ToArray())
         local.update_T_Account_License(merged)
-        Assert.Equal({"B/K1", "A/K3"}, local.get_T_Account_License("").Select(Function(l) l.accountID & "/" & l.kubun).ToArray())
-        Assert.Equal("offline", local.get_T_Account_License("A").Single().kubun2)
+        Assert.Equal({"A/K2", "B/K1", "A/K1"}, local.get_T_Account_License("").Select(Function(l) l.accountID & "/" & l.kubun).ToArray())
+        Assert.Equal("offline", local.get_T_Account_License("A").Last().kubun2)
     End Sub
 
     <Fact>

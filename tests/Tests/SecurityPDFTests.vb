@@ -6,16 +6,10 @@ Imports FenleTra.Silverlight.Configuration.Install
 ' Adobe_Reader_Acrobat.checkInstall and Diagnostics.Process.During_execution on the way.
 Public Class SecurityPDFTests
 
-    Private Shared Function NewPdf() As String
-        Dim file As String = Path.Combine(TestEnv.NewFolder(), "doc.pdf")
-        System.IO.File.WriteAllText(file, "%PDF-1.4 test")
-        Return file
-    End Function
-
     <Fact>
     Public Sub PDF_opens_in_the_reader_and_closing_the_reader_is_told()
         TestEnv.Setup()
-        Dim original As String = NewPdf()
+        Dim original As String = TestEnv.NewPdf()
         Dim closed As SecurityPDF = Nothing
         Dim sec As New SecurityPDF(original, "K1", "K2", "param")
         AddHandler sec._closedPDFCompleted, Sub(s, p) closed = s
@@ -25,9 +19,7 @@ Public Class SecurityPDFTests
         Assert.Single(Directory.GetFiles(copies(0), "*.pdf"))
         Dim process As New FenleTra.Silverlight.Diagnostics.Process
         Assert.True(TestEnv.WaitFor(Function() process.During_execution("AcroRd32.exe"), 10))
-        For Each p As Object In New WindowsComponents.SWbemLocator().ConnectServer().ExecQuery("Select * From Win32_Process WHERE name='AcroRd32.exe'")
-            p.Terminate()
-        Next
+        TestEnv.EndReaders()
         Assert.True(TestEnv.WaitFor(Function() closed Is sec, 15))
         Assert.False(Directory.Exists(copies(0)))
         Assert.True(File.Exists(original))
@@ -39,7 +31,7 @@ Public Class SecurityPDFTests
         TestEnv.Setup()
         Dim reader As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AcroRd32.exe")
         Dim closedParam As Object = Nothing
-        Dim sec As New SecurityPDF(reader, "", NewPdf(), "exe")
+        Dim sec As New SecurityPDF(reader, "", TestEnv.NewPdf(), "exe")
         AddHandler sec._closedPDFCompleted, Sub(s, p) closedParam = p
         Assert.True(sec.openExe())
         Assert.True(TestEnv.WaitFor(Function() New FenleTra.Silverlight.Diagnostics.Process().During_execution("AcroRd32.exe"), 10))
@@ -61,7 +53,7 @@ Public Class SecurityPDFTests
         Try
             Assert.Equal("", New Adobe_Reader_Acrobat().checkInstall(32))
             Dim closed As Boolean
-            Dim sec As New SecurityPDF(NewPdf(), "", "", Nothing)
+            Dim sec As New SecurityPDF(TestEnv.NewPdf(), "", "", Nothing)
             AddHandler sec._closedPDFCompleted, Sub(s, p) closed = True
             shown = TestEnv.Printed(Sub() Assert.False(sec.openPDF()))
             Assert.Contains("インストールされていない", shown)

@@ -27,6 +27,20 @@ Public Module TestEnv
         Return folder
     End Function
 
+    ''' <summary>A new PDF file in a new folder.</summary>
+    Public Function NewPdf() As String
+        Dim file As String = Path.Combine(NewFolder(), "doc.pdf")
+        System.IO.File.WriteAllText(file, "%PDF-1.4 test")
+        Return file
+    End Function
+
+    ''' <summary>Ends every running reader, as its user would, through WMI.</summary>
+    Public Sub EndReaders()
+        For Each p As Object In New WindowsComponents.SWbemLocator().ConnectServer().ExecQuery("Select * From Win32_Process WHERE name='AcroRd32.exe'")
+            p.Terminate()
+        Next
+    End Sub
+
     ''' <summary>Runs the action and gives back what it printed (message boxes included).</summary>
     Public Function Printed(ByVal action As Action) As String
         Dim saved As TextWriter = Console.Out
