@@ -36,7 +36,6 @@ Namespace Global.H7_PelvoMex.Web
 
     <DataContract> Public Class Numeric
         <DataMember> Public Property First As Integer
-        <DataMember> Public Property Second As Integer
     End Class
 
     <DataContract> Public Class ReturnMessage
@@ -47,7 +46,6 @@ Namespace Global.H7_PelvoMex.Web
 
     <DataContract> Public Class Message
         <DataMember> Public Property Text As String
-        <DataMember> Public Property m_Text As String
     End Class
 
     <DataContract> Public Class Person

@@ -1,6 +1,5 @@
 ' Stand-in for the WCF RIA Services client library: contexts, queries and operations. A load or invoke
-' is carried by the context's DomainClient and completes before the call returns; its callback and
-' Completed handlers then run (a handler added later runs at once).
+' is carried by the context's DomainClient and completes before the call returns; its callback then runs.
 Imports System.ComponentModel.DataAnnotations
 Imports System.Reflection
 
@@ -24,10 +23,7 @@ Namespace System.ServiceModel.DomainServices.Client
     End Class
 
     Public MustInherit Class OperationBase
-        Private _completed As EventHandler
-        Public Property UserState As Object
         Public Property [Error] As Exception
-        Public Property IsComplete As Boolean
         Public Property IsErrorHandled As Boolean
 
         Public ReadOnly Property HasError As Boolean
@@ -40,23 +36,9 @@ Namespace System.ServiceModel.DomainServices.Client
             IsErrorHandled = True
         End Sub
 
-        Public Custom Event Completed As EventHandler
-            AddHandler(ByVal value As EventHandler)
-                If IsComplete Then value(Me, EventArgs.Empty) Else _completed = CType([Delegate].Combine(_completed, value), EventHandler)
-            End AddHandler
-            RemoveHandler(ByVal value As EventHandler)
-                _completed = CType([Delegate].Remove(_completed, value), EventHandler)
-            End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As EventArgs)
-                If _completed IsNot Nothing Then _completed(sender, e)
-            End RaiseEvent
-        End Event
-
-        ''' <summary>Ends the operation: callback, then Completed; an error nobody handled is reported as unhandled.</summary>
+        ''' <summary>Ends the operation: its callback runs; an error nobody handled is reported as unhandled.</summary>
         Friend Sub Complete(ByVal callback As Action)
-            IsComplete = True
             If callback IsNot Nothing Then callback()
-            RaiseEvent Completed(Me, EventArgs.Empty)
             If HasError AndAlso Not IsErrorHandled Then Console.Error.WriteLine("Unhandled Error in Silverlight Application " & [Error].Message)
         End Sub
     End Class
@@ -99,12 +81,6 @@ Namespace System.ServiceModel.DomainServices.Client
             _domainClient = domainClient
         End Sub
 
-        Public ReadOnly Property DomainClient As DomainClient
-            Get
-                Return _domainClient
-            End Get
-        End Property
-
         Protected MustOverride Function CreateEntityContainer() As EntityContainer
 
         Public ReadOnly Property EntityContainer As EntityContainer
@@ -135,7 +111,7 @@ Namespace System.ServiceModel.DomainServices.Client
         End Function
 
         Public Function Load(Of TEntity As Entity)(ByVal query As EntityQuery(Of TEntity), ByVal callback As Action(Of LoadOperation(Of TEntity)), ByVal userState As Object) As LoadOperation(Of TEntity)
-            Dim op As New LoadOperation(Of TEntity) With {.EntityQuery = query, .UserState = userState}
+            Dim op As New LoadOperation(Of TEntity) With {.EntityQuery = query}
             Load(op)
             op.Complete(If(callback Is Nothing, Nothing, Sub() callback(op)))
             Return op
@@ -155,14 +131,14 @@ Namespace System.ServiceModel.DomainServices.Client
         End Sub
 
         Protected Function InvokeOperation(ByVal operationName As String, ByVal returnType As Type, ByVal parameters As IDictionary(Of String, Object), ByVal hasSideEffects As Boolean, ByVal callback As Action(Of InvokeOperation), ByVal userState As Object) As InvokeOperation
-            Dim op As New InvokeOperation With {.OperationName = operationName, .UserState = userState}
+            Dim op As New InvokeOperation With {.OperationName = operationName}
             Invoke(op, returnType, parameters)
             op.Complete(If(callback Is Nothing, Nothing, Sub() callback(op)))
             Return op
         End Function
 
         Protected Function InvokeOperation(Of TValue)(ByVal operationName As String, ByVal returnType As Type, ByVal parameters As IDictionary(Of String, Object), ByVal hasSideEffects As Boolean, ByVal callback As Action(Of InvokeOperation(Of TValue)), ByVal userState As Object) As InvokeOperation(Of TValue)
-            Dim op As New InvokeOperation(Of TValue) With {.OperationName = operationName, .UserState = userState}
+            Dim op As New InvokeOperation(Of TValue) With {.OperationName = operationName}
             Invoke(op, returnType, parameters)
             op.Complete(If(callback Is Nothing, Nothing, Sub() callback(op)))
             Return op

@@ -18,7 +18,6 @@ Namespace System.Windows
 
     ''' <summary>An element of the visual tree.</summary>
     Public Class UIElement
-        Public Property Visibility As Visibility
         ''' <summary>Attached values set in XAML, such as Grid.Row.</summary>
         Public ReadOnly Property Attached As New Dictionary(Of String, String)
         Public Event MouseRightButtonDown As Input.MouseButtonEventHandler
@@ -152,11 +151,9 @@ Namespace System.Windows.Controls
     Public Class Button
         Inherits ContentControl
         Public Property Command As Input.ICommand
-        Public Event Click As RoutedEventHandler
 
-        ''' <summary>The plug-in's part: a click raises Click and runs the Command.</summary>
+        ''' <summary>The plug-in's part: a click runs the Command.</summary>
         Public Sub PerformClick()
-            RaiseEvent Click(Me, New RoutedEventArgs)
             If Command IsNot Nothing AndAlso Command.CanExecute(Nothing) Then Command.Execute(Nothing)
         End Sub
     End Class

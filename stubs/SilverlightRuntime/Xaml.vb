@@ -167,7 +167,6 @@ Namespace System.Windows.Markup
         Private Shared Function Convert(ByVal text As String, ByVal type As Type) As Object
             Dim t As Type = If(Nullable.GetUnderlyingType(type), type)
             If t.IsEnum Then Return [Enum].Parse(t, text)
-            If t Is GetType(Uri) Then Return New Uri(text, UriKind.RelativeOrAbsolute)
             If t Is GetType(Object) Then Return text
             Return System.Convert.ChangeType(text, t, Globalization.CultureInfo.InvariantCulture)
         End Function
@@ -197,7 +196,6 @@ Namespace System.Windows.Markup
                     If value IsNot Nothing AndAlso CStr(value) <> "" Then line &= " " & p & "=""" & CStr(value) & """"
                 End If
             Next
-            If TypeOf element Is UIElement AndAlso DirectCast(element, UIElement).Visibility = Visibility.Collapsed Then line &= " (collapsed)"
             output.WriteLine(line)
             If TypeOf element Is Controls.Panel Then
                 For Each child In DirectCast(element, Controls.Panel).Children

@@ -26,9 +26,9 @@ Public Class WshShell
         Return Environment.ExpandEnvironmentVariables(text)
     End Function
 
-    ''' <summary>Starts a command line and hands back its process.</summary>
-    Public Function Exec(ByVal command As String) As WshScriptExec
-        Return New WshScriptExec(CommandLine.Start(command))
+    ''' <summary>Starts a command line and hands back its process (its ProcessID).</summary>
+    Public Function Exec(ByVal command As String) As Win32_Process
+        Return New Win32_Process(CommandLine.Start(command))
     End Function
 
     ''' <summary>Starts a command line; when waitOnReturn is True, waits for it and returns its exit code.</summary>
@@ -41,21 +41,6 @@ Public Class WshShell
 
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
-End Class
-
-''' <summary>The object that WshShell.Exec hands back.</summary>
-Public Class WshScriptExec
-    Private ReadOnly _process As Process
-
-    Friend Sub New(ByVal p As Process)
-        _process = p
-    End Sub
-
-    Public ReadOnly Property ProcessID As Integer
-        Get
-            Return _process.Id
-        End Get
-    End Property
 End Class
 
 ''' <summary>WScript.Network: the computer's name.</summary>

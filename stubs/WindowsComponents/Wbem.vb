@@ -73,7 +73,7 @@ Public Class Win32_Processor
     End Property
 End Class
 
-''' <summary>A running process; a program run through mono goes by the name of its .exe file.</summary>
+''' <summary>A running process (also what WScript.Shell's Exec hands back); a program run through mono goes by the name of its .exe file.</summary>
 Public Class Win32_Process
     Private ReadOnly _process As Process
 

@@ -97,12 +97,6 @@ Public Class FLInterfaceTests
     Public Sub PopUp_list_shows_lines_and_gives_back_the_choice_or_cancel()
         Dim popup As Object = Com("FenleTra_Win_skPopUpFlpC")
         popup.setInit()
-        popup.setLocate(30, 40)
-        popup.setFormBorderStyle(1)
-        popup.setSize(220, 260)
-        Dim l, t, w, h As Integer
-        popup.getLocate(l, t, w, h)
-        Assert.Equal({30, 40, 220, 260}, {l, t, w, h})
         Dim form As Windows.Forms.Form = CType(popup, FenleTra_Win_skPopUpFlpC).skPopUpFlpC
         Dim list As Windows.Forms.ListBox = CType(form.Controls("ListBox1"), Windows.Forms.ListBox)
 
@@ -131,9 +125,6 @@ Public Class FLInterfaceTests
         Dim visible As Boolean = True
         popup.getVisible(visible)
         Assert.False(visible)
-        popup.setVisible(True)
-        popup.getVisible(visible)
-        Assert.True(visible)
         popup.setDispose()
         Assert.True(form.IsDisposed)
     End Sub

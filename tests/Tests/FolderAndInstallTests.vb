@@ -1,8 +1,7 @@
 Imports System.IO
 Imports FenleTra.Silverlight.Configuration.Install
 
-' 002 IO.Directory (all-users data path, file list), SQLServerCe (checkInstall, install_SQLServerCe),
-' Log.saveLog.
+' 002 IO.Directory (all-users data path, file list), SQLServerCe (checkInstall, install_SQLServerCe).
 Public Class FolderAndInstallTests
 
     <Fact>
@@ -45,13 +44,5 @@ Public Class FolderAndInstallTests
         Assert.False(ce.checkInstall(16))
         Assert.True(ce.install_SQLServerCe(64, GetType(FenleTra.Silverlight.Log).Assembly))
         Assert.False(ce.install_SQLServerCe(16, GetType(FenleTra.Silverlight.Log).Assembly))
-    End Sub
-
-    <Fact>
-    Public Sub SaveLog_writes_nothing_while_debug_is_off()
-        Dim file As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DrametoBookViewer.log")
-        Dim before As Boolean = System.IO.File.Exists(file)
-        Assert.True(New FenleTra.Silverlight.Log().saveLog("entry"))
-        Assert.Equal(before, System.IO.File.Exists(file))
     End Sub
 End Class

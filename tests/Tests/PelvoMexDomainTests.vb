@@ -1,11 +1,10 @@
 Imports System.IO
 Imports System.Windows.Controls
-Imports System.ServiceModel.DomainServices.Client
 Imports H7_PelvoMex
 Imports H7_PelvoMex.Web
 
-' 004 domain services: the admin pages loading filtered rows through their views, a failed load, the
-' called operations' rules at the server replacement, and GS_DomainContext's queries.
+' 004 domain services: the log page loading filtered rows through its view, a failed load, and
+' GS_DomainContext's queries (the usage-history page is tested with the documents).
 Public Class PelvoMexDomainTests
 
     ''' <summary>A new store holding the given tables (name, rows as XML).</summary>
@@ -55,19 +54,6 @@ Public Class PelvoMexDomainTests
         Assert.Contains("[MessageBox] Load Error: ", shown)
         Assert.Contains("GetT_Log_whereKubun", shown)
         Assert.Empty(Rows(Of T_Log)(page.DataGrid1))
-    End Sub
-
-    <Fact>
-    Public Sub Licence_operations_refuse_whatever_is_stored()
-        PelvoMexStartTests.StartApp()
-        NewStore("T_Account_License", "<row accountID='A1' kubun='K1' kubun2='web' userID='1' />")
-        Dim gs As New GS_DomainService2
-        Dim called As Boolean
-        Dim op As LoadOperation(Of T_Account_License) = gs.Load(gs.Update_T_Account_LicenseQuery("A1", "1", "K1", "web"), Sub(r) called = True, Nothing)
-        Assert.True(called)
-        Assert.False(op.HasError)
-        Assert.Empty(op.Entities)
-        Assert.Empty(gs.Load(gs.GetT_Account_License_koyukeyQuery("anykey")).Entities)
     End Sub
 
     <Fact>

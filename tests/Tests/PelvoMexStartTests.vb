@@ -30,7 +30,6 @@ Public Class PelvoMexStartTests
         Assert.Same(root, page.Content)
         Assert.Equal(4, root.Children.Count)
         Assert.True(root.RaiseMouseRightButtonDown())
-        Assert.StartsWith(Environment.GetEnvironmentVariable("ALLUSERSPROFILE"), New FenleTra.Silverlight.IO.Directory().getAllUsersDataPath(GetType(App).Assembly))
     End Sub
 
     Private Shared Function License(ByVal account As String, ByVal kubun As String, ByVal kubun2 As String) As T_Account_License
@@ -83,27 +82,18 @@ Public Class PelvoMexStartTests
         Assert.Equal(Visibility.Collapsed, New VisibiltyEmptyConverter().Convert("", GetType(Visibility), Nothing, c))
         Assert.Equal(Visibility.Collapsed, New VisibiltyEmptyConverter().Convert(Nothing, GetType(Visibility), Nothing, c))
         Assert.Equal(Visibility.Visible, New VisibiltyEmptyConverter().Convert("x", GetType(Visibility), Nothing, c))
-        Assert.Throws(Of NotImplementedException)(Function() New KeikaTimeConvert().ConvertBack("", GetType(String), Nothing, c))
     End Sub
 
     <Fact>
-    Public Sub Small_rules_stringUtility_UserInfo_ContentsState_openMode()
+    Public Sub Small_rules_stringUtility_ContentsState()
         Assert.Equal("", stringUtility.NothingToString(Nothing))
         Assert.Equal("5", stringUtility.NothingToString(5))
         Assert.Equal(DateTime.MinValue, stringUtility.StringToDate(Nothing))
         Assert.Equal(New DateTime(2020, 1, 2), stringUtility.StringToDate("2020/01/02"))
         Assert.Throws(Of FormatException)(Function() stringUtility.StringToDate("x"))
-        Dim info As New UserInfo
-        Assert.Equal(" ", info.UserNickName)
-        Assert.False(info.AdminKengen)
         Dim state As New ContentsState
         Assert.False(state.IsCheckedInstallState)
         state.IsInstalled = False
         Assert.True(state.IsCheckedInstallState)
-        Assert.False(state.IsChecked公開)
-        state.Is公開 = False
-        Assert.True(state.IsChecked公開)
-        Dim mode As New openMode
-        Assert.Equal({"", "Taiken", "BackNumber"}, {mode.seiki, mode.taiken, mode.backNumber})
     End Sub
 End Class

@@ -14,8 +14,6 @@ Namespace Net
         Public cacheMode As Boolean = True
         ''' <summary>ダウンロードに失敗したら True</summary>
         Public flgError As Boolean
-        ''' <summary>進捗(%)</summary>
-        Public progressPercentage As Integer
     End Class
 
     ''' <summary>
@@ -66,8 +64,6 @@ Namespace Net
         End Sub
 
         Protected Sub wc_DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
-            Dim DownLoadList As DownLoadData = TryCast(e.UserState, DownLoadData)
-            If DownLoadList IsNot Nothing Then DownLoadList.progressPercentage = e.ProgressPercentage
         End Sub
 
         Private Sub startWaiting()
@@ -85,7 +81,6 @@ Namespace Net
                     'キャッシュを避けるため時刻をクエリに付ける
                     strUri &= If(strUri.Contains("?"), "&", "?") & "nocache=" & DateTime.Now.Ticks
                 End If
-                AddHandler wc.DownloadProgressChanged, AddressOf wc_DownloadProgressChanged
                 DownloadFile(wc, New System.Uri(strUri), DownLoadList)
             Loop
         End Sub
