@@ -63,6 +63,7 @@ Namespace Net
             startWaiting()
         End Sub
 
+        ''' <summary>DownLoad が完了時に外すハンドラ (進捗は使わない)</summary>
         Protected Sub wc_DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
         End Sub
 
