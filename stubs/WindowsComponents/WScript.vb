@@ -63,7 +63,9 @@ Friend Module CommandLine
 
     ''' <summary>
     ''' Splits off the program as Windows does: a quoted first part, or else the shortest run of
-    ''' space-separated words that names an existing file. Backslashes become "/". A .exe file is a
+    ''' space-separated words that names an existing file. Backslashes become "/". As on Windows, a
+    ''' document starts by its file type's HKEY_CLASSES_ROOT\&lt;type&gt;\shell\open\command, and a program
+    ''' named without a folder by its App Paths entry (both from Mono's registry). A .exe file is a
     ''' program of this project and runs through mono.
     ''' </summary>
     Friend Function Start(ByVal command As String) As Process
@@ -85,6 +87,12 @@ Friend Module CommandLine
             arguments = String.Join(" ", words, n, words.Length - n)
         End If
         program = ToPath(program)
+        Dim fileType As Object = Microsoft.Win32.Registry.GetValue("HKEY_CLASSES_ROOT\" & Path.GetExtension(program), "", Nothing)
+        Dim open As Object = If(fileType Is Nothing, Nothing, Microsoft.Win32.Registry.GetValue("HKEY_CLASSES_ROOT\" & CStr(fileType) & "\shell\open\command", "", Nothing))
+        If open IsNot Nothing AndAlso File.Exists(program) Then Return Start(CStr(open).Replace("%1", program) & " " & arguments)
+        If Not program.Contains(Path.DirectorySeparatorChar) AndAlso Not File.Exists(program) Then
+            program = CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\" & program, "", program))
+        End If
         Dim info As ProcessStartInfo
         If program.EndsWith(".exe", StringComparison.OrdinalIgnoreCase) AndAlso File.Exists(program) Then
             info = New ProcessStartInfo("mono", """" & program & """ " & arguments)

@@ -6,7 +6,7 @@ Imports FenleTra.Silverlight.Net
 ' failed download is flagged and writes nothing.
 Public Class DownLoadTests
 
-    Private Shared Function Serve(ByVal body As Byte()) As HttpListener
+    Friend Shared Function Serve(ByVal body As Byte(), Optional ByVal served As String = "/file.bin") As HttpListener
         Dim listener As New HttpListener
         Dim port As Integer = New Random().Next(20000, 40000)
         listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
@@ -16,7 +16,7 @@ Public Class DownLoadTests
                 Try
                     Do
                         Dim ctx As HttpListenerContext = listener.GetContext()
-                        If ctx.Request.Url.AbsolutePath = "/file.bin" Then
+                        If ctx.Request.Url.AbsolutePath = served Then
                             ctx.Response.OutputStream.Write(body, 0, body.Length)
                         Else
                             ctx.Response.StatusCode = 404
