@@ -91,7 +91,7 @@ Friend Module CommandLine
         Dim open As Object = If(fileType Is Nothing, Nothing, Microsoft.Win32.Registry.GetValue("HKEY_CLASSES_ROOT\" & CStr(fileType) & "\shell\open\command", "", Nothing))
         If open IsNot Nothing AndAlso File.Exists(program) Then Return Start(CStr(open).Replace("%1", program) & " " & arguments)
         If Not program.Contains(Path.DirectorySeparatorChar) AndAlso Not File.Exists(program) Then
-            program = CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\" & program, "", program))
+            program = If(CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\" & program, "", Nothing)), program)
         End If
         Dim info As ProcessStartInfo
         If program.EndsWith(".exe", StringComparison.OrdinalIgnoreCase) AndAlso File.Exists(program) Then
