@@ -52,12 +52,12 @@ Public Class FolderAndInstallTests
     ''' Serves the body as the 64-bit package under the address that App was loaded from, calls
     ''' install_SQLServerCe from the working folder and gives back what _InstallCompleted told.
     ''' </summary>
-    Private Shared Function Install(ByVal ce As SQLServerCe, ByVal package As Byte(), ByVal workFolder As String) As Boolean
+    Private Shared Function Install(ByVal package As Byte(), ByVal workFolder As String) As Boolean
         Dim listener As Net.HttpListener = DownLoadTests.Serve(package, "/Install/SSCERuntime_x64-JPN.msi")
         Dim saved As String = Environment.CurrentDirectory
         Dim told As Boolean? = Nothing
-        Dim handler As SQLServerCe._InstallCompletedEventHandler = Sub(success) told = success
-        AddHandler ce._InstallCompleted, handler
+        Dim ce As New SQLServerCe
+        AddHandler ce._InstallCompleted, Sub(success) told = success
         Try
             PelvoMexStartTests.StartApp().Host.Source = New Uri(listener.Prefixes.First() & "ClientBin/H7_PelvoMex.xap")
             Environment.CurrentDirectory = workFolder
@@ -65,7 +65,6 @@ Public Class FolderAndInstallTests
             Assert.True(TestEnv.WaitFor(Function() told.HasValue, 60))
             Return told.Value
         Finally
-            RemoveHandler ce._InstallCompleted, handler
             Environment.CurrentDirectory = saved
             listener.Stop()
         End Try
@@ -99,14 +98,14 @@ Public Class FolderAndInstallTests
             Dim wixl As Process = Process.Start(New ProcessStartInfo("wixl", "-a x64 -o ce.msi ce.wxs") With {.WorkingDirectory = wix, .UseShellExecute = False})
             wixl.WaitForExit()
             Assert.Equal(0, wixl.ExitCode)
-            Assert.True(Install(ce, File.ReadAllBytes(Path.Combine(wix, "ce.msi")), TestEnv.NewFolder()))
+            Assert.True(Install(File.ReadAllBytes(Path.Combine(wix, "ce.msi")), TestEnv.NewFolder()))
             Assert.True(ce.checkInstall(64))
             Assert.Empty(Directory.GetFiles(New FenleTra.Silverlight.IO.Directory().getAllUsersDataPath(GetType(FenleTra.Silverlight.Log).Assembly), "*.msi"))
 
             Environment.SetEnvironmentVariable("ProgramW6432", TestEnv.NewFolder())
             Dim notPackage As Byte() = Text.Encoding.ASCII.GetBytes("not a package")
             Dim work As String = TestEnv.NewFolder()
-            Assert.False(Install(ce, notPackage, work))
+            Assert.False(Install(notPackage, work))
             Assert.False(ce.checkInstall(64))
             Assert.Equal(notPackage, File.ReadAllBytes(Path.Combine(work, "SSCERuntime_x64-JPN.msi")))
         Finally
