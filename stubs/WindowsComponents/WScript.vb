@@ -11,11 +11,6 @@ Public Class WshShell
         Dim cut As Integer = name.LastIndexOf("\"c)
         Dim keyName As String = name.Substring(0, cut)
         Dim valueName As String = name.Substring(cut + 1)
-        Dim hive As String = keyName.Split("\"c)(0).ToUpperInvariant()
-        Select Case hive
-            Case "HKLM" : keyName = "HKEY_LOCAL_MACHINE" & keyName.Substring(4)
-            Case "HKCU" : keyName = "HKEY_CURRENT_USER" & keyName.Substring(4)
-        End Select
         Dim value As Object = Microsoft.Win32.Registry.GetValue(keyName, valueName, Nothing)
         If value Is Nothing Then Throw New ArgumentException("Invalid root in registry key """ & name & """.")
         Return value

@@ -32,8 +32,7 @@ Public Class SWbemServices
                 For Each p As Process In Process.GetProcesses()
                     Dim item As New Win32_Process(p)
                     If item.HasEnded Then Continue For
-                    If field = "" _
-                       OrElse (field = "processid" AndAlso CStr(item.ProcessId) = value) _
+                    If (field = "processid" AndAlso CStr(item.ProcessId) = value) _
                        OrElse (field = "name" AndAlso String.Equals("'" & item.Name.Replace("\", "\\").Replace("'", "\'") & "'", value, StringComparison.OrdinalIgnoreCase)) Then
                         result.Add(item)
                     End If
