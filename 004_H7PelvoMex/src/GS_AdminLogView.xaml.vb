@@ -24,7 +24,7 @@ Public Partial Class GS_AdminLogView
             ' Without this, the data source rethrows the load error after the message box closes.
             e.MarkErrorAsHandled()
         End If
-        If e.HasError Then
+        If e.HasError AndAlso Not e.IsErrorHandled Then
             System.Windows.MessageBox.Show(e.Error.ToString(), "Load Error", System.Windows.MessageBoxButton.OK)
             e.MarkErrorAsHandled()
         End If

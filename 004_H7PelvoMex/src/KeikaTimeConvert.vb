@@ -15,7 +15,7 @@ Public Class KeikaTimeConvert
         If str Is Nothing Then
             Return Nothing
         Else
-            Return str.Replace("0日", "").Replace("0時間", "")
+            Return Text.RegularExpressions.Regex.Replace(str, "(?<!\d)0(日|時間)", "")
         End If
     End Function
 

@@ -33,6 +33,12 @@ Namespace System.Windows.Controls
             End Get
         End Property
 
+        Public ReadOnly Property IsErrorHandled As Boolean
+            Get
+                Return _op.IsErrorHandled
+            End Get
+        End Property
+
         Public Sub MarkErrorAsHandled()
             _op.MarkErrorAsHandled()
         End Sub

@@ -76,6 +76,7 @@ Public Class PelvoMexStartTests
     Public Sub Converters_shorten_time_and_turn_visibility()
         Dim c As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
         Assert.Equal("3時間20分", New KeikaTimeConvert().Convert("0日3時間20分", GetType(String), Nothing, c))
+        Assert.Equal("10日20時間5分", New KeikaTimeConvert().Convert("10日20時間5分", GetType(String), Nothing, c))
         Assert.Null(New KeikaTimeConvert().Convert(5, GetType(String), Nothing, c))
         Assert.Equal(Visibility.Visible, New UnVisibilityConverter().Convert(Visibility.Collapsed, GetType(Visibility), Nothing, c))
         Assert.Equal(Visibility.Collapsed, New UnVisibilityConverter().Convert(Visibility.Visible, GetType(Visibility), Nothing, c))
