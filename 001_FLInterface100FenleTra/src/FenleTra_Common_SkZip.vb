@@ -8,9 +8,12 @@ Imports System.IO
   ''' before a failure stay on disk.
   ''' </summary>
   Public Function Exec_UnZIP(ByVal zipPath As String, ByVal extractDir As String) As Boolean
+    Dim zipFileStream As FileInputStream = Nothing
+    Dim zipIn As ZipInputStream = Nothing
+    Dim fos As FileOutputStream = Nothing
     Try
-      Dim zipFileStream = New FileInputStream(zipPath)
-      Dim zipIn = New ZipInputStream(zipFileStream)
+      zipFileStream = New FileInputStream(zipPath)
+      zipIn = New ZipInputStream(zipFileStream)
 
       Dim ent As ZipEntry = zipIn.getNextEntry()
       Do Until ent Is Nothing
@@ -22,7 +25,7 @@ Imports System.IO
           ' Directory entries are skipped, so parent folders come from each file's own path; an
           ' empty directory in the archive is not created.
           Directory.CreateDirectory(dirName)
-          Dim fos As FileOutputStream = New FileOutputStream(filePath)
+          fos = New FileOutputStream(filePath)
           ' The J# streams read into SByte arrays; each read copies at most 8192 bytes.
           Dim buf As SByte() = New SByte(8192 - 1) {}
           Dim r As Integer
@@ -35,51 +38,58 @@ Imports System.IO
             End If
           Loop Until r <= 0
           fos.close()
+          fos = Nothing
         End If
         ent = zipIn.getNextEntry()
       Loop
-      zipIn.close()
-      zipFileStream.close()
       Exec_UnZIP = True
     Catch ex As Exception
       Exec_UnZIP = False
       Throw
+    Finally
+      If fos IsNot Nothing Then fos.close()
+      If zipIn IsNot Nothing Then zipIn.close()
+      If zipFileStream IsNot Nothing Then zipFileStream.close()
     End Try
   End Function
 
 
+  ''' <summary>
+  ''' Packs every file under extractDir into a new archive at zipPath, named by its path below extractDir.
+  ''' </summary>
   Public Function Exec_ToZIP(ByVal zipPath As String, ByVal extractDir As String) As Boolean
+    Dim zipFileStream As FileOutputStream = Nothing
+    Dim zipOut As ZipOutputStream = Nothing
+    Dim fis As FileInputStream = Nothing
     Try
-      Dim zipFileStream = New FileInputStream(zipPath)
-      Dim zipIn = New ZipInputStream(zipFileStream)
+      Dim baseDir As String = Path.GetFullPath(extractDir).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
+      Dim files As String() = Directory.GetFiles(baseDir, "*", SearchOption.AllDirectories)
+      zipFileStream = New FileOutputStream(zipPath)
+      zipOut = New ZipOutputStream(zipFileStream)
 
-      Dim ent As ZipEntry = zipIn.getNextEntry()
-      Do Until ent Is Nothing
-        'ファイルの場合
-        'ディレクトリについては、自動的に作成されるようだ
-        If Not ent.isDirectory Then
-          Dim filePath As String = ResolveEntryPath(extractDir, ent.getName())
-          Dim dirName As String = Path.GetDirectoryName(filePath)
-          Directory.CreateDirectory(dirName)
-          Dim fos As FileOutputStream = New FileOutputStream(filePath)
-          Dim buf As SByte() = New SByte(8192 - 1) {}
-          Dim r As Integer
-          Do
-            r = zipIn.read(buf, 0, buf.Length)
-            If r > 0 Then
-              fos.write(buf, 0, r)
-            End If
-          Loop Until r <= 0
-          fos.close()
-        End If
-        ent = zipIn.getNextEntry()
-      Loop
-      zipIn.close()
-      zipFileStream.close()
+      For Each filePath As String In files
+        zipOut.putNextEntry(New ZipEntry(filePath.Substring(baseDir.Length).Replace(Path.DirectorySeparatorChar, "/"c)))
+        fis = New FileInputStream(filePath)
+        Dim buf As SByte() = New SByte(8192 - 1) {}
+        Dim r As Integer
+        Do
+          r = fis.read(buf, 0, buf.Length)
+          If r > 0 Then
+            zipOut.write(buf, 0, r)
+          End If
+        Loop Until r <= 0
+        fis.close()
+        fis = Nothing
+        zipOut.closeEntry()
+      Next
       Exec_ToZIP = True
     Catch ex As Exception
       Exec_ToZIP = False
       Throw
+    Finally
+      If fis IsNot Nothing Then fis.close()
+      If zipOut IsNot Nothing Then zipOut.close()
+      If zipFileStream IsNot Nothing Then zipFileStream.close()
     End Try
   End Function
 

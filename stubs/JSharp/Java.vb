@@ -1,6 +1,6 @@
 ' Stand-in for J#'s runtime library: java.io.FileInputStream and FileOutputStream, and
-' java.util.zip.ZipInputStream and ZipEntry, with the members that SkZip calls. The zip reading is
-' handed on to System.IO.Compression. As in Java, the streams read and write signed bytes.
+' java.util.zip.ZipInputStream, ZipOutputStream and ZipEntry, with the members that SkZip calls. The zip
+' reading and writing is handed on to System.IO.Compression. As in Java, the streams read and write signed bytes.
 Imports System.IO
 Imports System.IO.Compression
 
@@ -13,13 +13,19 @@ Namespace java.io
             Stream = New FileStream(name, FileMode.Open, FileAccess.Read)
         End Sub
 
+        ''' <summary>Reads from the file; -1 at its end.</summary>
+        Public Function read(ByVal b As SByte(), ByVal off As Integer, ByVal len As Integer) As Integer
+            Dim n As Integer = Stream.Read(CType(CObj(b), Byte()), off, len)
+            Return If(n = 0, -1, n)
+        End Function
+
         Public Sub close()
             Stream.Dispose()
         End Sub
     End Class
 
     Public Class FileOutputStream
-        Private ReadOnly _stream As Stream
+        Friend ReadOnly _stream As Stream
 
         Public Sub New(ByVal name As String)
             _stream = New FileStream(name, FileMode.Create, FileAccess.Write)
@@ -41,7 +47,7 @@ Namespace java.util.zip
     Public Class ZipEntry
         Private ReadOnly _name As String
 
-        Friend Sub New(ByVal name As String)
+        Public Sub New(ByVal name As String)
             _name = name
         End Sub
 
@@ -85,6 +91,35 @@ Namespace java.util.zip
 
         Public Sub close()
             If _entry IsNot Nothing Then _entry.Dispose()
+            _archive.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>Writes the entries of a new zip file one after another.</summary>
+    Public Class ZipOutputStream
+        Private ReadOnly _archive As ZipArchive
+        Private _entry As Stream
+
+        Public Sub New(ByVal output As java.io.FileOutputStream)
+            _archive = New ZipArchive(output._stream, ZipArchiveMode.Create, True)
+        End Sub
+
+        Public Sub putNextEntry(ByVal e As ZipEntry)
+            closeEntry()
+            _entry = _archive.CreateEntry(e.getName()).Open()
+        End Sub
+
+        Public Sub write(ByVal b As SByte(), ByVal off As Integer, ByVal len As Integer)
+            _entry.Write(CType(CObj(b), Byte()), off, len)
+        End Sub
+
+        Public Sub closeEntry()
+            If _entry IsNot Nothing Then _entry.Dispose()
+            _entry = Nothing
+        End Sub
+
+        Public Sub close()
+            closeEntry()
             _archive.Dispose()
         End Sub
     End Class

@@ -68,7 +68,7 @@ Public Class FLInterfaceTests
     End Sub
 
     <Fact>
-    Public Sub SkZip_unpacks_into_the_folder_and_refuses_an_entry_outside()
+    Public Sub SkZip_packs_a_folder_unpacks_into_one_and_refuses_an_entry_outside()
         Dim folder As String = TestEnv.NewFolder()
         Dim zip As String = Path.Combine(folder, "a.zip")
         Using archive As ZipArchive = ZipFile.Open(zip, ZipArchiveMode.Create)
@@ -82,7 +82,14 @@ Public Class FLInterfaceTests
         Assert.True(skZip.Exec_UnZIP(zip, target))
         Assert.Equal(New String("x"c, 20000), File.ReadAllText(Path.Combine(target, "sub", "b.txt")))
         Assert.False(Directory.Exists(Path.Combine(target, "empty")))
-        Assert.True(skZip.Exec_ToZIP(zip, Path.Combine(folder, "out2")))
+        Dim packed As String = Path.Combine(folder, "packed.zip")
+        Assert.True(skZip.Exec_ToZIP(packed, target))
+        Using archive As ZipArchive = ZipFile.OpenRead(packed)
+            Assert.Equal(1, archive.Entries.Count)
+            Using r As New StreamReader(archive.GetEntry("sub/b.txt").Open())
+                Assert.Equal(New String("x"c, 20000), r.ReadToEnd())
+            End Using
+        End Using
 
         Dim evil As String = Path.Combine(folder, "evil.zip")
         Using archive As ZipArchive = ZipFile.Open(evil, ZipArchiveMode.Create)
