@@ -75,7 +75,7 @@ End Namespace
 
 
 Namespace System.Windows.Threading
-    ''' <summary>Raises Tick every Interval; ticks never overlap.</summary>
+    ''' <summary>Raises Tick every Interval until stopped; ticks never overlap.</summary>
     Public Class DispatcherTimer
         Private Shared ReadOnly TickLock As New Object
         Private _timer As Global.System.Threading.Timer
@@ -85,6 +85,10 @@ Namespace System.Windows.Threading
 
         Public Sub Start()
             _timer = New Global.System.Threading.Timer(AddressOf OnTick, Nothing, Interval, Interval)
+        End Sub
+
+        Public Sub [Stop]()
+            If _timer IsNot Nothing Then _timer.Dispose()
         End Sub
 
         Private Sub OnTick(ByVal state As Object)

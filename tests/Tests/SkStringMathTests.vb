@@ -60,6 +60,9 @@ Public Class SkStringMathTests
         Assert.Equal("10", m.Function_Syukei("min", values, 3))
         Assert.Equal("49", m.Function_Syukei("sum", values, 3))
         Assert.Equal("16.3333333333333", m.Function_Syukei("ave", values, 3).Substring(0, 16))
+        Dim dates As String() = {"2020/02/10", "2020/03/01", "2020/01/05"}
+        Assert.Equal("2020/03/01", m.Function_Syukei("max", dates, 3, "日付"))
+        Assert.Equal("2020/01/05", m.Function_Syukei("min", dates, 3, "日付"))
     End Sub
 
     <Fact>
@@ -67,6 +70,7 @@ Public Class SkStringMathTests
         Dim d As String() = {"2021/02/10"}
         Assert.Equal("2", m.Function_Date("month", d, 1))
         Assert.Equal("2020/02/10", m.Function_Date("歩掛年月日", d, 1))
+        Assert.Equal("2021/05/07", m.Function_Date("歩掛年月日", {"2021/5/7"}, 1))
     End Sub
 
     <Fact>

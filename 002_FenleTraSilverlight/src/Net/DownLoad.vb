@@ -66,6 +66,7 @@ Namespace Net
 
                     ' A single Read call assumes the stream returns all its bytes at once.
                     e.Result.Read(byteBuf, 0, CType(e.Result.Length, Integer))
+                    e.Result.Close()
 
                     'write the stream to the binary stream
                     objStream.Write(byteBuf)

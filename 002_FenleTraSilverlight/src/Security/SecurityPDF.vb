@@ -108,6 +108,8 @@ Public Class SecurityPDF
 
             MessageBox.Show("Adobe Readerの実行に失敗しました。" & vbCrLf & path & " が正しくインストールされていない可能性があります。")
             log.saveLog(ex.Message.ToString)
+            ' As when no reader is installed, Dispose removes the copy already made.
+            Me.Dispose()
             Return False
 
         End Try
@@ -201,8 +203,9 @@ Public Class SecurityPDF
 
                 If Not myDispatcherTimer Is Nothing Then
                     ' After this the handler no longer receives ticks, so Dispose is not reached
-                    ' again from the timer.
+                    ' again from the timer, and the stopped timer ticks no more.
                     RemoveHandler myDispatcherTimer.Tick, AddressOf timIDCheck_Tick
+                    myDispatcherTimer.Stop()
                 End If
                 'Adobe Readerを閉じる 
 

@@ -301,9 +301,8 @@ Public Class SkStringMath
                             If Len(strReturn) = 0 Then
                                 strReturn = strHikisu(i)
                             Else
-                                ' Val reads only the leading number, so "2020/01/05" compares as
-                                ' 2020.
-                                If Val(strHikisu(i)) > Val(strReturn) Then
+                                ' Dates compare as dates; an empty entry ranks lowest, as Val's 0 did.
+                                If Len(strHikisu(i)) <> 0 AndAlso CDate(strHikisu(i)) > CDate(strReturn) Then
                                     strReturn = strHikisu(i)
                                 End If
                             End If
@@ -336,7 +335,7 @@ Public Class SkStringMath
                             If Len(strReturn) = 0 Then
                                 strReturn = strHikisu(i)
                             Else
-                                If Val(strHikisu(i)) < Val(strReturn) Then
+                                If Len(strHikisu(i)) = 0 OrElse CDate(strHikisu(i)) < CDate(strReturn) Then
                                     strReturn = strHikisu(i)
                                 End If
                             End If
@@ -398,7 +397,7 @@ Public Class SkStringMath
                 If Month(CDate(strHikisu(0))) <= 3 Then
                     strDate = Format(DateSerial(Year(CDate(strHikisu(0))) - 1, Month(CDate(strHikisu(0))), Day(CDate(strHikisu(0)))), "yyyy/MM/dd")
                 Else
-                    strDate = Format(strHikisu(0), "yyyy/mm/dd")
+                    strDate = Format(CDate(strHikisu(0)), "yyyy/MM/dd")
                 End If
         End Select
         Return strDate
