@@ -25,18 +25,18 @@ Namespace java.io
     End Class
 
     Public Class FileOutputStream
-        Friend ReadOnly _stream As Stream
+        Friend ReadOnly Stream As Stream
 
         Public Sub New(ByVal name As String)
-            _stream = New FileStream(name, FileMode.Create, FileAccess.Write)
+            Stream = New FileStream(name, FileMode.Create, FileAccess.Write)
         End Sub
 
         Public Sub write(ByVal b As SByte(), ByVal off As Integer, ByVal len As Integer)
-            _stream.Write(CType(CObj(b), Byte()), off, len)
+            Stream.Write(CType(CObj(b), Byte()), off, len)
         End Sub
 
         Public Sub close()
-            _stream.Dispose()
+            Stream.Dispose()
         End Sub
     End Class
 
@@ -101,11 +101,10 @@ Namespace java.util.zip
         Private _entry As Stream
 
         Public Sub New(ByVal output As java.io.FileOutputStream)
-            _archive = New ZipArchive(output._stream, ZipArchiveMode.Create, True)
+            _archive = New ZipArchive(output.Stream, ZipArchiveMode.Create, True)
         End Sub
 
         Public Sub putNextEntry(ByVal e As ZipEntry)
-            closeEntry()
             _entry = _archive.CreateEntry(e.getName()).Open()
         End Sub
 
