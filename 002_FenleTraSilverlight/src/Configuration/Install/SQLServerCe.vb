@@ -14,7 +14,6 @@ Namespace Configuration.Install
         ''' </summary>
         Public Function checkInstall(ByVal intBit As Integer) As Boolean
             Dim sFileName As String
-            Dim Result_checkInstall As Boolean
             Dim objWshShell = AutomationFactory.CreateObject("WScript.Shell")
 
             Select Case intBit
@@ -27,10 +26,8 @@ Namespace Configuration.Install
             End Select
 
             Using objFSO = AutomationFactory.CreateObject("Scripting.FileSystemObject")
-                Result_checkInstall = objFSO.FileExists(sFileName)
+                Return objFSO.FileExists(sFileName)
             End Using
-
-            Return Result_checkInstall
         End Function
 
         Public Event _InstallCompleted(ByVal success As Boolean)
@@ -67,7 +64,7 @@ Namespace Configuration.Install
 
                 Dim objDownLoad As New FenleTra.Silverlight.Net.DownLoad(1)
                 AddHandler objDownLoad._OpenReadCompleted, New FenleTra.Silverlight.Net.DownLoad_Base._OpenReadCompletedEventHandler(
-                    Function(s, args, completed)
+                    Sub(s, args, completed)
                         objWshShell.Run("""" & objDownLoadData.destPath & """", ShowCmd.Show, True)
 
                         Using objFSO = AutomationFactory.CreateObject("Scripting.FileSystemObject")
@@ -80,7 +77,7 @@ Namespace Configuration.Install
                                 RaiseEvent _InstallCompleted(True)
                             End If
                         End Using
-                    End Function
+                    End Sub
                 )
                 objDownLoad.downloadSingleFile(objDownLoadData)
 
