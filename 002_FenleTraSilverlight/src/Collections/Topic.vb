@@ -70,18 +70,18 @@ Namespace Collections
 
     End Sub
 
-    Public Sub New(ByVal code__1 As String, ByVal title__1 As String, ByVal parent__2 As String)
-      Code = code__1
-      Title = title__1
-      Parent = parent__2
+    Public Sub New(ByVal strCode As String, ByVal strTitle As String, ByVal strParent As String)
+      Code = strCode
+      Title = strTitle
+      Parent = strParent
     End Sub
 
-    Public Sub New(ByVal code__1 As String, ByVal title__1 As String, ByVal rating__3 As Integer, ByVal childTopics__4 As Object)
-      Code = code__1
-      Title = title__1
+    Public Sub New(ByVal strCode As String, ByVal strTitle As String, ByVal intRating As Integer, ByVal objChildTopics As Object)
+      Code = strCode
+      Title = strTitle
       Parent = Code
-      Rating = rating__3
-      For Each child As Object In CType(childTopics__4, System.Collections.IEnumerable)
+      Rating = intRating
+      For Each child As Object In CType(objChildTopics, System.Collections.IEnumerable)
         ChildTopics.Add(New Topic(CType(child, String), CType(child, String), Code))
       Next
     End Sub

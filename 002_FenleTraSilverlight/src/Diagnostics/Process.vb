@@ -14,10 +14,10 @@ Namespace Diagnostics
 
             Try
 
-                Dim WbemServices = AutomationFactory.CreateObject("WbemScripting.SWbemLocator")
-                Dim objWbemObjectSet = WbemServices.ConnectServer()
+                Dim objLocator = AutomationFactory.CreateObject("WbemScripting.SWbemLocator")
+                Dim objService = objLocator.ConnectServer()
 
-                Dim objEnumItems = objWbemObjectSet.ExecQuery("SELECT * FROM win32_process WHERE name='" & Replace(Replace(strFileName, "\", "\\"), "'", "\'") & "'") ' 取得するプロセス名"cmd.exe" Excelプロセスの場合 "EXCEL.exe"
+                Dim objEnumItems = objService.ExecQuery("SELECT * FROM win32_process WHERE name='" & Replace(Replace(strFileName, "\", "\\"), "'", "\'") & "'") ' 取得するプロセス名"cmd.exe" Excelプロセスの場合 "EXCEL.exe"
                 For Each objItem In objEnumItems
                     '動作中のプロセスが見つかった
                     Return True

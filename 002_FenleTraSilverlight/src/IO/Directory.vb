@@ -52,12 +52,12 @@ Namespace IO
             ' gives "...\Viewer\data".
             strUserDataPath = System.IO.Path.Combine(oAllUsersProfile, attr.Product) & strOption
             strAppDataPath = System.IO.Path.Combine(oAppData, attr.Product) & strOption
-            Using fso2 As Object = AutomationFactory.CreateObject("Scripting.FileSystemObject")
+            Using fso As Object = AutomationFactory.CreateObject("Scripting.FileSystemObject")
 
                 '既存チェック フォルダがあればそれを返す
-                If fso2.FolderExists(strUserDataPath) Then
+                If fso.FolderExists(strUserDataPath) Then
                     Return strUserDataPath
-                ElseIf fso2.FolderExists(strAppDataPath) Then
+                ElseIf fso.FolderExists(strAppDataPath) Then
 
                     Return strAppDataPath
                 End If
@@ -66,13 +66,13 @@ Namespace IO
                 Try
                     ' CreateFolder makes only the last folder level, so any parent folders named
                     ' in strOption must already exist.
-                    fso2.CreateFolder(strUserDataPath)
+                    fso.CreateFolder(strUserDataPath)
                     '作成したフォルダのパスを返す
                     Return strUserDataPath
                 Catch ex As System.Exception
                     'ユーザーデータパスに書き込めなかったらAppDataに変更
                     Try
-                        fso2.CreateFolder(strAppDataPath)
+                        fso.CreateFolder(strAppDataPath)
                         '作成したフォルダのパスを返す
                         Return strAppDataPath
                     Catch ex2 As System.Exception

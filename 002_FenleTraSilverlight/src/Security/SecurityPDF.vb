@@ -80,7 +80,7 @@ Public Class SecurityPDF
                     Return False
                 End If
 
-                Dim l As Object
+                Dim objExec As Object
 
                 log.saveLog("Adobe Reader起動開始準備")
 
@@ -88,11 +88,11 @@ Public Class SecurityPDF
                 log.saveLog("Adobe Reader起動開始：" & path & " /n /A ""messages=0=OpenActions"" """ & _openFilePath & """")
                 ' /n starts a separate Reader process, so the recorded process ID belongs to this
                 ' document's window.
-                l = wsh.Exec(path & " /n /A ""messages=0=OpenActions"" """ & _openFilePath & """")
+                objExec = wsh.Exec(path & " /n /A ""messages=0=OpenActions"" """ & _openFilePath & """")
 
-                If Not l Is Nothing Then
-                    _intProcessID = l.ProcessID
-                    l = Nothing
+                If Not objExec Is Nothing Then
+                    _intProcessID = objExec.ProcessID
+                    objExec = Nothing
                 End If
 
                 log.saveLog("Adobe Reader起動完了")
@@ -125,14 +125,14 @@ Public Class SecurityPDF
 
         Dim wsh = AutomationFactory.CreateObject("WScript.Shell")
         Try
-            Dim l As Object
+            Dim objExec As Object
 
             ' Stripping quotes and adding them back gives one quoted path whether or not the
             ' caller quoted it. _kubunNo2 follows it as the arguments.
-            l = wsh.Exec("""" & Me._originalFilePath.Trim(""""c) & """ " & _kubunNo2)
-            If Not l Is Nothing Then
-                _intProcessID = l.ProcessID
-                l = Nothing
+            objExec = wsh.Exec("""" & Me._originalFilePath.Trim(""""c) & """ " & _kubunNo2)
+            If Not objExec Is Nothing Then
+                _intProcessID = objExec.ProcessID
+                objExec = Nothing
             End If
 
 
@@ -168,16 +168,16 @@ Public Class SecurityPDF
 
     Private Sub timIDCheck_Tick(ByVal sender As Object, ByVal e As EventArgs)
         ' 終了してたら閉じる
-        Dim ar1 As Object
-        Dim w As Object = AutomationFactory.CreateObject("WbemScripting.SWbemLocator")
-        Dim s As Object = w.ConnectServer
+        Dim objProcesses As Object
+        Dim objLocator As Object = AutomationFactory.CreateObject("WbemScripting.SWbemLocator")
+        Dim objService As Object = objLocator.ConnectServer
 
 
-        ar1 = s.ExecQuery(("Select * From Win32_Process WHERE ProcessId=" & _intProcessID))
+        objProcesses = objService.ExecQuery(("Select * From Win32_Process WHERE ProcessId=" & _intProcessID))
 
         ' While the process still exists the timer keeps polling every 5 seconds. Only a missing
         ' process leads to Dispose.
-        If ar1.count > 0 Then
+        If objProcesses.count > 0 Then
         Else
 
             ' 終了してるのでなんか
@@ -224,10 +224,10 @@ Public Class SecurityPDF
                         Exit For
                     Next
 
-                    Using app As Object = AutomationFactory.CreateObject("Scripting.FileSystemObject")
+                    Using fso As Object = AutomationFactory.CreateObject("Scripting.FileSystemObject")
                         ' Deleting the parent folder removes both the generated folder and the
                         ' copied PDF inside it.
-                        app.DeleteFolder(System.IO.Path.GetDirectoryName(_openFilePath), True)
+                        fso.DeleteFolder(System.IO.Path.GetDirectoryName(_openFilePath), True)
                     End Using
                 Catch ex As Exception
                 End Try
